@@ -1,0 +1,11 @@
+Public Class frm_mensagem_3
+
+    Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frm_mensagem_3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Copies the label text unparsed; My.Forms creates frm_abertura if none exists.
+        lbl_cashback.Text = My.Forms.frm_abertura.lbl_casback_utilizado.Text
+    End Sub
+End Class
