@@ -164,7 +164,7 @@ Partial Public Class frm_abertura
         TB.Close()
     End Sub
 
-    Private Sub Conectar_ao_Welriza()
+    Private Sub Conectar_ao_Koomer()
         vLocalAcessoK = "servidor.example"
         MyConex.DriverK = "{MySQL ODBC 3.51 Driver}"
         MyConex.NameK = "Conexão com Mysql"
@@ -176,7 +176,7 @@ Partial Public Class frm_abertura
         Conexao_MysqlK()
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         lbl_hora.Text = DateTime.Now.ToLongTimeString
 
         If bt_status_restaurante.Text = "RESTAURANTE ABERTO" And vStatusRede = "ok" Then
@@ -189,7 +189,7 @@ Partial Public Class frm_abertura
 
     End Sub
 
-    Private Sub bt_sair_Click(sender As Object, e As EventArgs)
+    Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         vPergunta = MsgBox("Deseja realmente fechar o gestor de pedido?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Fechar o gestor?")
         If vPergunta = vbNo Then
             Exit Sub
@@ -207,7 +207,7 @@ Partial Public Class frm_abertura
         End Try
     End Sub
 
-    Private Sub bt_aceitar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_aceitar_Click(sender As Object, e As EventArgs) Handles bt_aceitar.Click
         On Error Resume Next
 
         If Me.lbl_pedido.Text <> "" Then
@@ -277,7 +277,7 @@ Partial Public Class frm_abertura
             End If
         End If
 
-        If vQtdeViasWelriza > 0 Then
+        If vQtdeViasKoomer > 0 Then
             Imprimir_Vias()
         End If
 

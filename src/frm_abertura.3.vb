@@ -8,7 +8,7 @@ Partial Public Class frm_abertura
     ''' Any exception from the update, the push, the email or the reload ends up in the Catch below
     ''' and shows the same connection message.
     ''' </summary>
-    Private Sub bt_recusar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_recusar_Click(sender As Object, e As EventArgs) Handles bt_recusar.Click
         Try
             If lbl_pedido.Text <> "" Then
 
@@ -59,7 +59,7 @@ Partial Public Class frm_abertura
     ''' Unlike refusal, dispatch checks no status, so it can be applied at any stage and always sets
     ''' status 4.
     ''' </summary>
-    Private Sub bt_entregar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_entregar_Click(sender As Object, e As EventArgs) Handles bt_entregar.Click
         If lbl_pedido.Text <> "" Then
             Try
 
@@ -93,7 +93,7 @@ Partial Public Class frm_abertura
     ''' There is no Try here. A database error, or a label holding text that is not numeric, raises
     ''' out of this handler.
     ''' </summary>
-    Private Sub bt_finalizar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_finalizar_Click(sender As Object, e As EventArgs) Handles bt_finalizar.Click
 
         ' Both totals start at 0. Total_Creditos_Acu is never read from the row, so
         ' credito_acumulado is overwritten with this order's credit alone, not added to it.

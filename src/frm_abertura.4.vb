@@ -39,7 +39,7 @@ Partial Public Class frm_abertura
         Return Replace(Replace(valor, "\", "\\"), "'", "''")
     End Function
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If lbl_pedido.Text <> "" Then
             Call Imprimir_Vias()
         Else
@@ -59,7 +59,7 @@ Partial Public Class frm_abertura
         Loop
 
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles bt_status_restaurante.Click
         ' The current state is taken from the button text, so these captions must match exactly.
         If bt_status_restaurante.Text = "RESTAURANTE FECHADO" Then
             lbl_quantidade_pedidos.Text = "-1"
@@ -122,10 +122,10 @@ Partial Public Class frm_abertura
         End If
 
     End Sub
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         My.Forms.frm_quem_pausar.Show()
     End Sub
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
         If lbl_telefone.Text <> "" Then
             My.Forms.cad_observacao_clientes.lbl_telefone_cliente.Text = lbl_telefone.Text
             My.Forms.cad_observacao_clientes.lbl_nome_cliente.Text = lbl_cliente.Text
@@ -134,7 +134,7 @@ Partial Public Class frm_abertura
             MsgBox("Não foi informado nenhum cliente a ser consultado ou ser inserido alguma observação.", vbInformation, "Informação.")
         End If
     End Sub
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Dim vMinuto As String
         Dim vHora As String
 
@@ -163,7 +163,7 @@ Partial Public Class frm_abertura
         End If
     End Sub
 
-    Private Sub bt_gerenciador_Click(sender As Object, e As EventArgs)
+    Private Sub bt_gerenciador_Click(sender As Object, e As EventArgs) Handles bt_gerenciador.Click
         mod_variavel.vCod_Empresa = lbl_cod_empresa.Text
         My.Forms.frm_senha.Show()
 
@@ -213,7 +213,7 @@ Partial Public Class frm_abertura
         website = "https://pedidos.example/log/painel/"
         Process.Start(website)
     End Sub
-    Private Sub ntf_bandeija_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub ntf_bandeija_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ntf_bandeija.MouseDoubleClick
         Me.Show()
     End Sub
 

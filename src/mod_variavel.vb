@@ -17,7 +17,7 @@ Module mod_variavel
     Public vCodigoEmpresa As String
     Public vMENSAGEM As String
     Public vCIDADE_RESTAURANTE As String
-    Public vQtdeViasWelriza As Integer
+    Public vQtdeViasKoomer As Integer
     Public vContadorVias As Integer
     Public vVALOR_MENSAGEM As String
     Public vLog As String
@@ -38,5 +38,16 @@ Module mod_variavel
 
     Public vValorTxMotoboyBruta As Double
     Public vValorTxMotoboy As Double
+
+    Public vLocalAcessoK As String
+    Public vNomeFantasia As String
+    Public vEndereco As String
+    Public vBairro As String
+    Public vCidade As String
+    Public vTelefone As String
+    Public vStatusRede As String
+    Public vNumeroTelefone As String
+    Public vcontador_linha As Integer
+    Public vReferencia As String
 
 End Module
