@@ -30,6 +30,9 @@ Public Module Ambiente
 
     ''' <summary>Resets the data and returns the order desk behind the licence check.</summary>
     Public Function Abertura() As Evrevo.frm_abertura
+        For Each aberto In Application.OpenForms.Cast(Of Form).ToList()
+            aberto.Close()
+        Next
         Rodar("db/setup.sh --reset-only")
         Dim pasta = Path.Combine(Path.GetTempPath(), "evrevo_testes")
         Rodar("db/workdir.sh " & pasta)
@@ -73,13 +76,29 @@ Public Module Ambiente
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
         For Each f As Form In Application.OpenForms
             If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") AndAlso Respostas.Count > 0 Then
-                Mensagens.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                Mensagens.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                    Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))) & " " & f.Text)
                 f.DialogResult = Respostas.Dequeue()
                 If Respostas.Count = 0 Then Relogio.Stop()
                 Exit For
             End If
         Next
     End Sub
+
+    ''' <summary>Shows frm_menu, the manager window, as frm_senha leaves it.</summary>
+    Public Function Menu() As Evrevo.frm_menu
+        Dim m = Global.Evrevo.My.MyProject.Forms.frm_menu
+        m.Show()
+        Return m
+    End Function
+
+    ''' <summary>The index of the first grid row whose cell in that column holds the text, or -1.</summary>
+    Public Function Linha(grade As DataGridView, coluna As Integer, texto As String) As Integer
+        For Each r As DataGridViewRow In grade.Rows
+            If CStr(r.Cells(coluna).Value) = texto Then Return r.Index
+        Next
+        Return -1
+    End Function
 
     Public Function Consultar(sql As String) As Object
         Using c As New MySqlConnection("server=127.0.0.1;database=evrevo_evrevo;user id=root;password=root;allow zero datetime=true")
