@@ -1026,8 +1026,7 @@ Partial Class frm_abertura
         '
         'frm_abertura
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 15.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1360, 740)
         Me.Controls.Add(Me.bt_sair)
