@@ -142,6 +142,14 @@ Partial Public Class frm_abertura
         MyConex.PortaK = 3306
         MyConex.BancoK = "evrevo_evrevo"
         Conexao_MysqlK()
+        MyConex.DriverKl = MyConex.DriverK
+        MyConex.NameKl = MyConex.NameK
+        MyConex.HostKl = MyConex.HostK
+        MyConex.UserKl = MyConex.UserK
+        MyConex.SenhaKl = MyConex.SenhaK
+        MyConex.PortaKl = MyConex.PortaK
+        MyConex.BancoKl = "evrevo_evrevo"
+        Conexao_MysqlKL()
 
         On Error Resume Next
 
@@ -231,6 +239,7 @@ Partial Public Class frm_abertura
             End If
 
             sql = "update empresa set proxima_comanda = '" & CInt(Me.txt_id_ncomanda.Text) + 1 & "'"
+            Conexao.Execute(sql)
 
             vNumeroTelefone = Replace(Me.lbl_telefone.Text, "(", "")
             vNumeroTelefone = Replace(vNumeroTelefone, ")", "")
@@ -271,6 +280,9 @@ Partial Public Class frm_abertura
                 End If
 
             Next
+            If Me.lbl_casback_utilizado.Text > 0 Then
+                My.Forms.frm_mensagem_3.Show()
+            End If
             If Me.lbl_origem_pedido.Text = "welriza" Then
                 vStatusPedido = "Obrigado. Seu pedido acabou de ser ACEITO por " & Me.lbl_nome_empresa.Text & ". Logo, logo você estará recebendo."
                 Enviar_Push()

@@ -129,6 +129,7 @@ Partial Public Class frm_abertura
         If lbl_telefone.Text <> "" Then
             My.Forms.cad_observacao_clientes.lbl_telefone_cliente.Text = lbl_telefone.Text
             My.Forms.cad_observacao_clientes.lbl_nome_cliente.Text = lbl_cliente.Text
+            My.Forms.cad_observacao_clientes.lbl_cod_empresa.Text = lbl_cod_empresa.Text
             My.Forms.cad_observacao_clientes.Show()
         Else
             MsgBox("Não foi informado nenhum cliente a ser consultado ou ser inserido alguma observação.", vbInformation, "Informação.")

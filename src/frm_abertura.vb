@@ -175,6 +175,7 @@ Partial Public Class frm_abertura
             ' Any difference from the built-in version, older or newer, launches the updater and
             ' terminates this program.
             If TB.Fields("versao_gestor").Value <> vVersao_Gestor Then
+                frm_mensagem_2.ShowDialog()
                 Process.Start("C:\Evrevo\atualiza.exe")
                 End
             End If
@@ -419,6 +420,7 @@ Partial Public Class frm_abertura
 
         dbg_produto.Rows.Clear()
         ConsultarPedido()
+        Verificar_Status_Pedido()
 
     End Sub
 

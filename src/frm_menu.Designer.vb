@@ -31,9 +31,11 @@ Partial Class frm_menu
         Me.CadastroProdutoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CadastroDeCategoriaDeOpçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CadastroDeAdicionaisEOpçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CadastroDeTiposDeCartãoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InformaçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VendasEfetuadasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AvaliaçãoDoClienteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MinhasPromoçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SobreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContatoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
@@ -57,7 +59,7 @@ Partial Class frm_menu
         '
         'CadastroToolStripMenuItem
         '
-        Me.CadastroToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfiguraçãoDoKoomerToolStripMenuItem, Me.FamiliaToolStripMenuItem, Me.CadastroProdutoToolStripMenuItem, Me.CadastroDeCategoriaDeOpçõesToolStripMenuItem, Me.CadastroDeAdicionaisEOpçõesToolStripMenuItem})
+        Me.CadastroToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfiguraçãoDoKoomerToolStripMenuItem, Me.FamiliaToolStripMenuItem, Me.CadastroProdutoToolStripMenuItem, Me.CadastroDeCategoriaDeOpçõesToolStripMenuItem, Me.CadastroDeAdicionaisEOpçõesToolStripMenuItem, Me.CadastroDeTiposDeCartãoToolStripMenuItem})
         Me.CadastroToolStripMenuItem.Name = "CadastroToolStripMenuItem"
         Me.CadastroToolStripMenuItem.Size = New System.Drawing.Size(70, 19)
         Me.CadastroToolStripMenuItem.Text = "Cadastro"
@@ -92,9 +94,15 @@ Partial Class frm_menu
         Me.CadastroDeAdicionaisEOpçõesToolStripMenuItem.Size = New System.Drawing.Size(262, 22)
         Me.CadastroDeAdicionaisEOpçõesToolStripMenuItem.Text = "Cadastro de Adicionais e Opções"
         '
+        'CadastroDeTiposDeCartãoToolStripMenuItem
+        '
+        Me.CadastroDeTiposDeCartãoToolStripMenuItem.Name = "CadastroDeTiposDeCartãoToolStripMenuItem"
+        Me.CadastroDeTiposDeCartãoToolStripMenuItem.Size = New System.Drawing.Size(262, 22)
+        Me.CadastroDeTiposDeCartãoToolStripMenuItem.Text = "Cadastro de Tipos de Cartão"
+        '
         'InformaçõesToolStripMenuItem
         '
-        Me.InformaçõesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VendasEfetuadasToolStripMenuItem, Me.AvaliaçãoDoClienteToolStripMenuItem})
+        Me.InformaçõesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VendasEfetuadasToolStripMenuItem, Me.AvaliaçãoDoClienteToolStripMenuItem, Me.MinhasPromoçõesToolStripMenuItem})
         Me.InformaçõesToolStripMenuItem.Name = "InformaçõesToolStripMenuItem"
         Me.InformaçõesToolStripMenuItem.Size = New System.Drawing.Size(88, 19)
         Me.InformaçõesToolStripMenuItem.Text = "Informações"
@@ -110,6 +118,12 @@ Partial Class frm_menu
         Me.AvaliaçãoDoClienteToolStripMenuItem.Name = "AvaliaçãoDoClienteToolStripMenuItem"
         Me.AvaliaçãoDoClienteToolStripMenuItem.Size = New System.Drawing.Size(185, 22)
         Me.AvaliaçãoDoClienteToolStripMenuItem.Text = "Avaliação do Cliente"
+        '
+        'MinhasPromoçõesToolStripMenuItem
+        '
+        Me.MinhasPromoçõesToolStripMenuItem.Name = "MinhasPromoçõesToolStripMenuItem"
+        Me.MinhasPromoçõesToolStripMenuItem.Size = New System.Drawing.Size(185, 22)
+        Me.MinhasPromoçõesToolStripMenuItem.Text = "Minhas Promoções"
         '
         'SobreToolStripMenuItem
         '
@@ -202,4 +216,6 @@ Partial Class frm_menu
     Friend WithEvents ToolStripButton1 As ToolStripButton
     Friend WithEvents ToolStripButton2 As ToolStripButton
     Friend WithEvents ToolStripButton3 As ToolStripButton
+    Friend WithEvents CadastroDeTiposDeCartãoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MinhasPromoçõesToolStripMenuItem As ToolStripMenuItem
 End Class

@@ -60,6 +60,16 @@ Public Class frm_menu
         Me.Close()
     End Sub
 
+    Private Sub CadastroDeTiposDeCartãoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CadastroDeTiposDeCartãoToolStripMenuItem.Click
+        frm_cad_tipo_cartao.MdiParent = Me
+        frm_cad_tipo_cartao.Show()
+    End Sub
+
+    Private Sub MinhasPromoçõesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MinhasPromoçõesToolStripMenuItem.Click
+        frm_pesq_minhas_promocoes.MdiParent = Me
+        frm_pesq_minhas_promocoes.Show()
+    End Sub
+
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         frm_cad_divulgacao.MdiParent = Me
         frm_cad_divulgacao.Show()

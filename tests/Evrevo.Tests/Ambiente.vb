@@ -7,8 +7,8 @@ Imports MySql.Data.MySqlClient
 ''' <summary>
 ''' What every test starts from: the seeded database reset, the working folder with the files the
 ''' program reads, and the default instance of frm_abertura in the state the passed licence check
-''' leaves (Carregar_Dados_Conexao called, the shared connection made). The licence check itself is
-''' not passed: Form1_Load is never run here.
+''' leaves (Carregar_Dados_Conexao called, the shared connection made, the restaurant's values set).
+''' The licence check itself is not passed: Form1_Load is never run here.
 ''' </summary>
 Public Module Ambiente
 
@@ -33,6 +33,7 @@ Public Module Ambiente
         For Each aberto In Application.OpenForms.Cast(Of Form).ToList()
             aberto.Close()
         Next
+        Passos.Clear()
         Rodar("db/setup.sh --reset-only")
         Dim pasta = Path.Combine(Path.GetTempPath(), "evrevo_testes")
         Rodar("db/workdir.sh " & pasta)
@@ -41,6 +42,11 @@ Public Module Ambiente
         Evrevo.mod_nova_conexao.WConexao = New MySqlConnection(Evrevo.mod_nova_conexao.caminho)
         f.cmb_key.DataSource = Evrevo.Class_ler_arquivo.lerArquivo("c:\evrevo\key.txt", ",")
         f.Carregar_Dados_Conexao()
+        Evrevo.mod_variavel.vCNPJ_Restaurante = "12.345.678/0001-90"
+        Evrevo.mod_variavel.vCIDADE_RESTAURANTE = "São Paulo"
+        Evrevo.mod_variavel.vQtdeViasKoomer = 1
+        Evrevo.mod_variavel.vVALOR_MENSAGEM = "0.25"
+        f.lbl_quantidade_pedidos.Text = "-1"
         Return f
     End Function
 
@@ -58,7 +64,12 @@ Public Module Ambiente
         Chamar(alvo, metodo, alvo, EventArgs.Empty)
     End Sub
 
-    Private ReadOnly Respostas As New Queue(Of DialogResult)
+    ''' <summary>Selects an order on the desk as a click on its label in the order list does.</summary>
+    Public Sub Selecionar(f As Evrevo.frm_abertura, chave As String)
+        Chamar(f, "Label_Click", New Label With {.Name = chave}, EventArgs.Empty)
+    End Sub
+
+    Private ReadOnly Passos As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Public ReadOnly Mensagens As New List(Of String)
     Private WithEvents Relogio As Timer
 
@@ -67,19 +78,34 @@ Public Module Ambiente
     ''' </summary>
     Public Sub Responder(ParamArray respostas() As DialogResult)
         For Each r In respostas
-            Ambiente.Respostas.Enqueue(r)
+            Passo(Nothing, Sub(f)
+                               Mensagens.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                                   Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))) & " " & f.Text)
+                               f.DialogResult = r
+                           End Sub)
         Next
+    End Sub
+
+    ''' <summary>Does the action on the next form of that type shown as a dialog (ShowDialog).</summary>
+    Public Sub Durante(Of T As Form)(acao As Action(Of T))
+        Passo(GetType(T), Sub(f) f.BeginInvoke(Sub() acao(CType(f, T))))
+    End Sub
+
+    Private Sub Passo(tipo As Type, acao As Action(Of Form))
+        Passos.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(tipo, acao))
         If Relogio Is Nothing Then Relogio = New Timer With {.Interval = 50}
         Relogio.Start()
     End Sub
 
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
+        If Passos.Count = 0 Then
+            Relogio.Stop()
+            Exit Sub
+        End If
+        Dim tipo = Passos.Peek().Key
         For Each f As Form In Application.OpenForms
-            If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") AndAlso Respostas.Count > 0 Then
-                Mensagens.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
-                    Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))) & " " & f.Text)
-                f.DialogResult = Respostas.Dequeue()
-                If Respostas.Count = 0 Then Relogio.Stop()
+            If f.Modal AndAlso If(tipo Is Nothing, f.GetType().Name.Contains("MessageBox"), tipo Is f.GetType()) Then
+                Passos.Dequeue().Value.Invoke(f)
                 Exit For
             End If
         Next
@@ -100,8 +126,8 @@ Public Module Ambiente
         Return -1
     End Function
 
-    Public Function Consultar(sql As String) As Object
-        Using c As New MySqlConnection("server=127.0.0.1;database=evrevo_evrevo;user id=root;password=root;allow zero datetime=true")
+    Public Function Consultar(sql As String, Optional banco As String = "evrevo_evrevo") As Object
+        Using c As New MySqlConnection("server=127.0.0.1;database=" & banco & ";user id=root;password=root;allow zero datetime=true")
             c.Open()
             Return New MySqlCommand(sql, c).ExecuteScalar()
         End Using
