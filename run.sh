@@ -6,6 +6,7 @@ set -e
 cd "$(dirname "$0")"
 ROOT=$(pwd)
 bash db/setup.sh
+bash services.sh
 command -v mono >/dev/null || apt-get install -y mono-complete libgdiplus
 command -v xvfb-run >/dev/null || apt-get install -y xvfb xauth
 dotnet build src/Evrevo.vbproj -o "$ROOT/out" >/dev/null

@@ -34,6 +34,8 @@ Public Module Ambiente
             aberto.Close()
         Next
         Passos.Clear()
+        If Relogio IsNot Nothing Then Relogio.Dispose()
+        Relogio = Nothing
         Rodar("db/setup.sh --reset-only")
         Dim pasta = Path.Combine(Path.GetTempPath(), "evrevo_testes")
         Rodar("db/workdir.sh " & pasta)
@@ -68,6 +70,11 @@ Public Module Ambiente
     Public Sub Selecionar(f As Evrevo.frm_abertura, chave As String)
         Chamar(f, "Label_Click", New Label With {.Name = chave}, EventArgs.Empty)
     End Sub
+
+    ''' <summary>Whether the control itself is set visible, as on a shown form (the desk is never shown here).</summary>
+    Public Function Exibido(c As Control) As Boolean
+        Return CBool(GetType(Control).GetField("is_visible", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(c))
+    End Function
 
     Private ReadOnly Passos As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Public ReadOnly Mensagens As New List(Of String)

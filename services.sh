@@ -1,0 +1,30 @@
+#!/bin/bash
+# Starts what the order desk reaches outside the program, on this machine (run as root):
+# the push stand-in (stubs/push.sh), the mail server (stubs/mail.sh), CUPS with the cups-pdf
+# printer as the default printer (receipts become PDFs in $HOME/PDF) and ALSA's null device for
+# the new-order sound. Idempotent.
+set -e
+cd "$(dirname "$0")"
+export DEBIAN_FRONTEND=noninteractive
+need=""
+command -v cupsd >/dev/null || need="$need cups"
+[ -e /usr/lib/cups/backend/cups-pdf ] || need="$need printer-driver-cups-pdf"
+command -v pdftotext >/dev/null || need="$need poppler-utils"
+ls /usr/lib/x86_64-linux-gnu/libasound.so.2 >/dev/null 2>&1 || need="$need libasound2"
+if [ -n "$need" ]; then
+  apt-get update -qq
+  apt-get install -y -qq $need >/dev/null
+fi
+[ -f /etc/asound.conf ] && grep -q "type null" /etc/asound.conf || echo 'pcm.!default { type null }' > /etc/asound.conf
+if ! lpstat -r 2>/dev/null | grep -q "is running"; then
+  service cups start >/dev/null 2>&1
+  for i in $(seq 1 20); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
+fi
+if ! lpstat -d 2>/dev/null | grep -q "PDF"; then
+  lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+  lpadmin -d PDF
+  cupsenable PDF
+  cupsaccept PDF
+fi
+bash stubs/push.sh
+bash stubs/mail.sh
