@@ -36,11 +36,19 @@ Public Module Ambiente
         Passos.Clear()
         If Relogio IsNot Nothing Then Relogio.Dispose()
         Relogio = Nothing
+        ' Every default instance is made anew on this test's thread.
+        Dim forms = Global.Evrevo.My.MyProject.Forms
+        For Each campo In forms.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If GetType(Form).IsAssignableFrom(campo.FieldType) AndAlso campo.GetValue(forms) IsNot Nothing Then
+                CType(campo.GetValue(forms), Form).Dispose()
+                campo.SetValue(forms, Nothing)
+            End If
+        Next
         Rodar("db/setup.sh --reset-only")
         Dim pasta = Path.Combine(Path.GetTempPath(), "evrevo_testes")
         Rodar("db/workdir.sh " & pasta)
         Environment.CurrentDirectory = pasta
-        Dim f = Global.Evrevo.My.MyProject.Forms.frm_abertura
+        Dim f = forms.frm_abertura
         Evrevo.mod_nova_conexao.WConexao = New MySqlConnection(Evrevo.mod_nova_conexao.caminho)
         f.cmb_key.DataSource = Evrevo.Class_ler_arquivo.lerArquivo("c:\evrevo\key.txt", ",")
         f.Carregar_Dados_Conexao()
@@ -111,7 +119,7 @@ Public Module Ambiente
         End If
         Dim tipo = Passos.Peek().Key
         For Each f As Form In Application.OpenForms
-            If f.Modal AndAlso If(tipo Is Nothing, f.GetType().Name.Contains("MessageBox"), tipo Is f.GetType()) Then
+            If f.Modal AndAlso f.Visible AndAlso f.IsHandleCreated AndAlso If(tipo Is Nothing, f.GetType().Name.Contains("MessageBox"), tipo Is f.GetType()) Then
                 Passos.Dequeue().Value.Invoke(f)
                 Exit For
             End If
@@ -131,6 +139,18 @@ Public Module Ambiente
             If CStr(r.Cells(coluna).Value) = texto Then Return r.Index
         Next
         Return -1
+    End Function
+
+    Public Const LogPush = "/var/tmp/evrevo/push.log"
+
+    ''' <summary>What the push stand-in recorded after the log had that many bytes.</summary>
+    Public Function PushDesde(tamanho As Long) As String
+        Dim b = File.ReadAllBytes(LogPush)
+        Return Text.Encoding.UTF8.GetString(b, CInt(tamanho), b.Length - CInt(tamanho))
+    End Function
+
+    Public Function Linhas(grade As DataGridView) As Integer
+        Return grade.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
     End Function
 
     Public Function Consultar(sql As String, Optional banco As String = "evrevo_evrevo") As Object

@@ -39,14 +39,13 @@ Public Class TestesExternos
 
     <Fact>
     Public Sub Recusar_pedido_koomer_manda_o_push_de_recusa_com_o_token_do_cliente()
-        Const Log = "/var/tmp/evrevo/push.log"
         Dim f = Abertura()
-        Dim tamanho = New FileInfo(Log).Length
+        Dim tamanho = New FileInfo(LogPush).Length
         Selecionar(f, "1001-0001")
         Clicar(f, "bt_recusar_Click")
         Assert.Equal("1", Consultar("select status_pedido from delivery_a where chave_unica = '1001-0001'"))
         Assert.Equal("", f.lbl_pedido.Text)
-        Dim linhas = File.ReadAllText(Log, Encoding.UTF8).Substring(CInt(tamanho)).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim linhas = PushDesde(tamanho).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim campos = linhas.Single().Split(vbTab)
         Assert.Equal({"app.example", "/admin/aplicativo/enviaPush.php", "token=token-push-maria-0001",
                       "msg=Seu pedido foi RECUSADO por Cantina Boa Mesa. Entre em contato para saber maiores detalhes."}, campos)

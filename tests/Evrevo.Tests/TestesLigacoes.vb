@@ -8,7 +8,7 @@ Public Class TestesLigacoes
     <Fact>
     Public Sub Chamar_motoboy_grava_o_cliente_e_o_servico_da_empresa()
         Dim f = Abertura()
-        Dim tamanho = New IO.FileInfo("/var/tmp/evrevo/push.log").Length
+        Dim tamanho = New IO.FileInfo(LogPush).Length
         Selecionar(f, "1001-0001")
         Durante(Of frm_cad_chamar_motoboy)(Sub(m) Clicar(m, "bt_chamar_Click"))
         Responder(DialogResult.OK)
@@ -17,7 +17,7 @@ Public Class TestesLigacoes
         Assert.Equal("Maria Souza", Consultar("select cliente_razao_social from tbl_cliente where cliente_id_empresa = 1"))
         Assert.Equal("1,2", Consultar("select servico_array_motoboy from tbl_servico where servico_empresa_id = 1"))
         Assert.Equal(CStr(Consultar("select cliente_id from tbl_cliente")), CStr(Consultar("select servico_cliente_id from tbl_servico")))
-        Dim push = IO.File.ReadAllText("/var/tmp/evrevo/push.log").Substring(CInt(tamanho))
+        Dim push = PushDesde(tamanho)
         Assert.StartsWith("servidor.example" & vbTab & "/log/aplicativo/envia_push_log.php" & vbTab &
                           "device_motoboy=" & CStr(Consultar("select token_push from tbl_motoboy where motoboy_id = 1")), push)
     End Sub

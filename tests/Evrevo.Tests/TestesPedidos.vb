@@ -91,6 +91,22 @@ Public Class TestesPedidos
     End Sub
 
     <Fact>
+    Public Sub Finalizar_pedido_koomer_da_cashback_de_6_por_cento_no_primeiro_e_1_depois()
+        Dim f = Abertura()
+        Selecionar(f, "1001-0003")
+        Clicar(f, "bt_finalizar_Click")
+        Assert.Equal("5", Status("1001-0003"))
+        Assert.Equal(2.22D, CDec(Consultar("select meus_creditos from cliente where id_cliente = 3")))
+        Assert.Equal(2.22D, CDec(Consultar("select credito_acumulado from cliente where id_cliente = 3")))
+        Assert.Equal("Nao", Consultar("select primeiro_pedido from cliente where id_cliente = 3"))
+
+        Selecionar(f, "1001-0001")
+        Clicar(f, "bt_finalizar_Click")
+        Assert.Equal(4D, CDec(Consultar("select meus_creditos from cliente where id_cliente = 1")))
+        Assert.Equal(0.7D, CDec(Consultar("select credito_acumulado from cliente where id_cliente = 1")))
+    End Sub
+
+    <Fact>
     Public Sub Abrir_e_fechar_o_restaurante_grava_o_status_e_o_log()
         Dim f = Abertura()
         f.bt_status_restaurante.Text = "RESTAURANTE FECHADO"
