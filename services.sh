@@ -10,6 +10,7 @@ need=""
 command -v cupsd >/dev/null || need="$need cups"
 [ -e /usr/lib/cups/backend/cups-pdf ] || need="$need printer-driver-cups-pdf"
 command -v pdftotext >/dev/null || need="$need poppler-utils"
+command -v ss >/dev/null || need="$need iproute2"
 ls /usr/lib/x86_64-linux-gnu/libasound.so.2 >/dev/null 2>&1 || need="$need libasound2"
 if [ -n "$need" ]; then
   apt-get update -qq
