@@ -48,13 +48,6 @@ Public Class frm_cad_adicional
         dbg_adicional.ClearSelection()
     End Sub
 
-    ''' <summary>
-    ''' Reads a price typed with a comma or a dot ("2,50" or "2.50") whatever the culture.
-    ''' </summary>
-    Private Function Ler_Valor(ByVal texto As String, ByRef valor As Decimal) As Boolean
-        Return Decimal.TryParse(Replace(Trim(texto), ",", "."), Globalization.NumberStyles.AllowDecimalPoint, Globalization.CultureInfo.InvariantCulture, valor)
-    End Function
-
     Private Sub Rotina_Salvar_Adicional()
         Dim valor As Decimal
         If Trim(txt_descricao_adicional.Text) = "" Then

@@ -85,13 +85,6 @@ Public Class frm_cad_produto
         dbg_produto.ClearSelection()
     End Sub
 
-    ''' <summary>
-    ''' Reads a price typed with a comma or a dot ("12,50" or "12.50") whatever the culture.
-    ''' </summary>
-    Private Function Ler_Valor(ByVal texto As String, ByRef valor As Decimal) As Boolean
-        Return Decimal.TryParse(Replace(Trim(texto), ",", "."), Globalization.NumberStyles.AllowDecimalPoint, Globalization.CultureInfo.InvariantCulture, valor)
-    End Function
-
     Private Sub Rotina_Salvar_Produto()
         Dim valor As Decimal
         If Trim(txt_nome_produto.Text) = "" Then

@@ -24,4 +24,11 @@ Module mod_rotinas_diversas
 
     End Function
 
+    ''' <summary>
+    ''' Reads a price typed with a comma or a dot ("12,50" or "12.50") whatever the culture.
+    ''' </summary>
+    Public Function Ler_Valor(ByVal texto As String, ByRef valor As Decimal) As Boolean
+        Return Decimal.TryParse(Replace(Trim(texto), ",", "."), Globalization.NumberStyles.AllowDecimalPoint, Globalization.CultureInfo.InvariantCulture, valor)
+    End Function
+
 End Module

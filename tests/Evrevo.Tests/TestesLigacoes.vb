@@ -93,7 +93,7 @@ Public Class TestesLigacoes
         Assert.True(Forms.frm_cad_tipo_cartao.Visible)
         Clicar(m, "MinhasPromoçõesToolStripMenuItem_Click")
         Assert.Same(m, Forms.frm_pesq_minhas_promocoes.MdiParent)
-        Assert.Equal(1, Forms.frm_pesq_minhas_promocoes.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal(1, Linhas(Forms.frm_pesq_minhas_promocoes.dbg_pesquisa))
     End Sub
 
 End Class
