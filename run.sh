@@ -5,10 +5,13 @@
 set -e
 cd "$(dirname "$0")"
 ROOT=$(pwd)
+export DEBIAN_FRONTEND=noninteractive
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null; then
+  apt-get update -qq
+  apt-get install -y -qq mono-complete libgdiplus xvfb xauth >/dev/null
+fi
 bash db/setup.sh
 bash services.sh
-command -v mono >/dev/null || apt-get install -y mono-complete libgdiplus
-command -v xvfb-run >/dev/null || apt-get install -y xvfb xauth
 dotnet build src/Evrevo.vbproj -o "$ROOT/out" >/dev/null
 WORK=${1:-$ROOT/work}
 bash db/workdir.sh "$WORK"

@@ -56,6 +56,8 @@ Public Class frm_cad_produto
     ''' Selects the family whose code is given; an unknown or empty code leaves none selected.
     ''' </summary>
     Private Sub Selecionar_Familia(ByVal id_familia As String)
+        ' Twice: a combo box filled from a DataSource can keep its first item after one -1.
+        cmb_familia.SelectedIndex = -1
         cmb_familia.SelectedIndex = -1
         For i As Integer = 0 To cmb_familia.Items.Count - 1
             If CType(cmb_familia.Items(i), DataRowView)("id_familia").ToString() = id_familia Then
@@ -157,7 +159,7 @@ Public Class frm_cad_produto
         txt_id_produto.Text = ""
         txt_nome_produto.Text = ""
         txt_valor_produto.Text = ""
-        cmb_familia.SelectedIndex = -1
+        Selecionar_Familia("")
         txt_nome_produto.Focus()
     End Sub
 

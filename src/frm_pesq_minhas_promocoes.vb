@@ -35,7 +35,7 @@ Public Class frm_pesq_minhas_promocoes
         ' Only promotions of the restaurant in vCod_Empresa are listed.
         comando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
         Dim leitor As MySqlDataReader = comando.ExecuteReader
-        Dim letradado(6) As String
+        Dim letradado(7) As String
 
         While leitor.Read()
             letradado(0) = leitor.GetString(0) 'data
@@ -49,6 +49,7 @@ Public Class frm_pesq_minhas_promocoes
             letradado(4) = valor.ToString("c")
             letradado(5) = leitor.GetString(5) 'Aprovado
             letradado(6) = leitor.GetString(6) 'Data Agendamento
+            letradado(7) = leitor.GetString(7) 'Status
             Me.dbg_pesquisa.Rows.Add(letradado)
         End While
         leitor.Close()

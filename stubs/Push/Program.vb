@@ -17,6 +17,8 @@ Module Program
         If args.Length > 0 AndAlso args(0) <> "" Then logPath = args(0)
         Dim dir = Path.GetDirectoryName(Path.GetFullPath(logPath))
         If dir <> "" Then Directory.CreateDirectory(dir)
+        ' The log exists from the start, before the first request.
+        File.AppendAllText(logPath, "")
         Dim listener As New TcpListener(IPAddress.Any, 80)
         listener.Start()
         Console.WriteLine("Push stand-in listening on port 80, log " & logPath)

@@ -108,6 +108,22 @@ Public Class TestesCadastros
     End Sub
 
     <Fact>
+    Public Sub Produto_sem_familia_apos_limpar_e_recusado()
+        Abertura()
+        Clicar(Menu(), "CadastroProdutoToolStripMenuItem_Click")
+        Dim cad = Forms.frm_cad_produto
+        Chamar(cad, "dbg_produto_CellClick", cad, New DataGridViewCellEventArgs(1, Linha(cad.dbg_produto, 1, "X-Burger")))
+        Clicar(cad, "bt_limpar_Click")
+        Assert.Equal(-1, cad.cmb_familia.SelectedIndex)
+        cad.txt_nome_produto.Text = "Pudim de leite"
+        cad.txt_valor_produto.Text = "12,00"
+        Responder(DialogResult.OK)
+        Clicar(cad, "bt_salvar_Click")
+        Assert.Contains("Informe a família do produto.", Mensagens.Last())
+        Assert.Equal(0L, Consultar("select count(*) from produto where nome_produto = 'Pudim de leite'"))
+    End Sub
+
+    <Fact>
     Public Sub Adicional_incluido_aparece_para_pausar()
         Abertura()
         Clicar(Menu(), "CadastroDeAdicionaisEOpçõesToolStripMenuItem_Click")

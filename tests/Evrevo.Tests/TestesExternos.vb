@@ -20,13 +20,17 @@ Public Class TestesExternos
     End Function
 
     <Fact>
-    Public Sub Aceitar_pedido_manda_o_email_de_confirmacao_com_a_chave_e_os_produtos()
+    Public Sub Aceitar_pedido_koomer_manda_o_push_de_aceite_e_o_email_de_confirmacao_com_a_chave_e_os_produtos()
         Const Pasta = "/var/tmp/evrevo/mail"
         Dim f = Abertura()
         Dim antes = Directory.GetFiles(Pasta)
+        Dim tamanho = New FileInfo(LogPush).Length
         Selecionar(f, "1001-0001")
         Clicar(f, "bt_aceitar_Click")
         Assert.Equal("2", Consultar("select status_pedido from delivery_a where chave_unica = '1001-0001'"))
+        Assert.Equal({"app.example", "/admin/aplicativo/enviaPush.php", "token=token-push-maria-0001",
+                      "msg=Obrigado. Seu pedido acabou de ser ACEITO por Cantina Boa Mesa. Logo, logo você estará recebendo."},
+                     PushDesde(tamanho).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Single().Split(vbTab))
         Dim novo = Esperar(Function() Novos(Pasta, "*", antes), Function(a) a.Length > 0)
         Dim texto = File.ReadAllText(novo.Single())
         Assert.Contains("Subject: Cantina Boa MesaCONFIRMOU SEU PEDIDO.", texto)

@@ -85,15 +85,19 @@ Public Class TestesLigacoes
     End Sub
 
     <Fact>
-    Public Sub Menu_abre_tipos_de_cartao_e_minhas_promocoes()
+    Public Sub Menu_abre_tipos_de_cartao_e_minhas_promocoes_com_o_status_de_cada_uma()
         Abertura()
+        Consultar("insert into promocao (id_restaurante, id_produto, nome_produto, valor_original, valor_promocao, status) values ('1001', 2, 'Pizza Calabresa', 45, 39.9, '0')")
         Dim m = Menu()
         Clicar(m, "CadastroDeTiposDeCartãoToolStripMenuItem_Click")
         Assert.Same(m, Forms.frm_cad_tipo_cartao.MdiParent)
         Assert.True(Forms.frm_cad_tipo_cartao.Visible)
         Clicar(m, "MinhasPromoçõesToolStripMenuItem_Click")
         Assert.Same(m, Forms.frm_pesq_minhas_promocoes.MdiParent)
-        Assert.Equal(1, Linhas(Forms.frm_pesq_minhas_promocoes.dbg_pesquisa))
+        Dim grade = Forms.frm_pesq_minhas_promocoes.dbg_pesquisa
+        Assert.Equal(2, Linhas(grade))
+        Assert.Equal("1", CStr(grade.Rows(Linha(grade, 2, "X-Burger")).Cells(7).Value))
+        Assert.Equal("0", CStr(grade.Rows(Linha(grade, 2, "Pizza Calabresa")).Cells(7).Value))
     End Sub
 
 End Class
