@@ -1,8 +1,9 @@
 #!/bin/bash
 # Starts what the order desk reaches outside the program, on this machine (run as root):
 # the push stand-in (stubs/push.sh), the mail server (stubs/mail.sh), CUPS with the cups-pdf
-# printer as the default printer (receipts become PDFs in $HOME/PDF) and ALSA's null device for
-# the new-order sound. Idempotent.
+# printer as the default printer (receipts become PDFs in $HOME/PDF), ALSA's null device for
+# the new-order sound and the updater stand-in (stubs/Atualiza), started from
+# /Evrevo/atualiza.exe, where Mono looks for C:\Evrevo\atualiza.exe. Idempotent.
 set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
@@ -27,5 +28,15 @@ if ! lpstat -d 2>/dev/null | grep -q "PDF"; then
   cupsenable PDF
   cupsaccept PDF
 fi
+# Mono hands a .NET program at that path to mono under its Windows name, which mono can't open:
+# the path holds a script that starts the stand-in.
+A=/var/tmp/evrevo/atualiza-bin/atualiza.exe
+if [ ! -f $A ] || [ -n "$(find stubs/Atualiza -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' \) -newer $A)" ]; then
+  dotnet build stubs/Atualiza/Atualiza.vbproj -o "$(dirname $A)" >/dev/null
+  touch $A
+fi
+mkdir -p /Evrevo
+printf '#!/bin/sh\nexec mono %s "$@"\n' $A > /Evrevo/atualiza.exe
+chmod 755 /Evrevo/atualiza.exe
 bash stubs/push.sh
 bash stubs/mail.sh
