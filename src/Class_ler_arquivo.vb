@@ -11,6 +11,7 @@ Public Class Class_ler_arquivo
         leitor = File.OpenText(vkey)
 
         dados = Split(leitor.ReadToEnd, delimitador)
+        leitor.Close()
 
         Return dados
 

@@ -111,7 +111,7 @@ Partial Class cad_observacao_clientes
         Me.lbl_telefone_cliente.Name = "lbl_telefone_cliente"
         Me.lbl_telefone_cliente.Size = New System.Drawing.Size(51, 15)
         Me.lbl_telefone_cliente.TabIndex = 26
-        Me.lbl_telefone_cliente.Text = "Label2"
+        Me.lbl_telefone_cliente.Text = ""
         '
         'lbl_nome_cliente
         '
@@ -121,7 +121,7 @@ Partial Class cad_observacao_clientes
         Me.lbl_nome_cliente.Name = "lbl_nome_cliente"
         Me.lbl_nome_cliente.Size = New System.Drawing.Size(51, 15)
         Me.lbl_nome_cliente.TabIndex = 27
-        Me.lbl_nome_cliente.Text = "Label2"
+        Me.lbl_nome_cliente.Text = ""
         '
         'dbg_pesquisa
         '

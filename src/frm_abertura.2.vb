@@ -7,8 +7,8 @@ Partial Public Class frm_abertura
     Private Sub ConsultarPedido()
         Timer1.Enabled = False
         'Carrega dados do pedido feito
-        WConexao.Open()
         Try
+            WConexao.Open()
             Dim cmd1 = New MySqlDataAdapter("Select * From delivery_a where chave_unica = @chave_unica", WConexao)
             cmd1.SelectCommand.Parameters.AddWithValue("@chave_unica", vChaveUnica)
             Dim dr = New DataTable()
@@ -108,6 +108,8 @@ Partial Public Class frm_abertura
                 lbl_pedidos_deste_cliente.Text = "0"
             End If
         Catch ex As Exception
+            Limpar_Dados_Pedido()
+            MsgBox("Sem conexão com base de dados. Tente novamente.", vbInformation, "Conexão falha.")
         End Try
         WConexao.Close()
 
@@ -203,9 +205,9 @@ Partial Public Class frm_abertura
             Exit Sub
         End If
         vLog = "Gestor FECHADO pelo estabelecimento com status " & bt_status_restaurante.Text & " às " & Now
-        ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & Me.lbl_cod_empresa.Text & "','" & Format(Now, "yyyy/MM/dd") & "', '" & vLog & "','" & Me.lbl_nome_empresa.Text & "')")
-        vLog = ""
         Try
+            CriarComando(ConexaoK, "insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values (?, ?, ?, ?)", Me.lbl_cod_empresa.Text, Format(Now, "yyyy/MM/dd"), vLog, Me.lbl_nome_empresa.Text).Execute()
+            vLog = ""
             ConexaoK.Execute("update restaurante Set status_restaurante = '0' where id_restaurante = '" & Me.lbl_cod_empresa.Text & "'")
 
             Me.Close()
@@ -219,6 +221,8 @@ Partial Public Class frm_abertura
         On Error Resume Next
 
         If Me.lbl_pedido.Text <> "" Then
+            ' A failed read or write of the order goes to Falha: no push, print or e-mail follows.
+            On Error GoTo Falha
             Me.bt_aceitar.Enabled = False
             Me.Carregar_Dados_Conexao()
             Me.txt_id_ncomanda.Text = ""
@@ -237,6 +241,7 @@ Partial Public Class frm_abertura
                 Me.txt_id_ncomanda.Text = TB1.Fields("proxima_comanda").Value
                 Me.txt_id_ncomanda.Text = Me.txt_id_ncomanda.Text.PadLeft(9, "0")
             End If
+            TB1.Close()
 
             sql = "update empresa set proxima_comanda = '" & CInt(Me.txt_id_ncomanda.Text) + 1 & "'"
             Conexao.Execute(sql)
@@ -277,9 +282,11 @@ Partial Public Class frm_abertura
                             "', " & "'" & "" & "','" & "" & "','" & "Nao" & "','" & "" & "','" & "" & "','" & "Sim" & "','" & "Nao" & "')"
                         CriarComando(Conexao, sql, vNumeroTelefone, Me.dbg_produto.Rows(linha).Cells(3).Value, Me.dbg_produto.Rows(linha).Cells(4).Value, Me.dbg_produto.Rows(linha).Cells(1).Value).Execute()
                     End If
+                    TBProd.Close()
                 End If
 
             Next
+            On Error Resume Next
             If Me.lbl_casback_utilizado.Text > 0 Then
                 My.Forms.frm_mensagem_3.Show()
             End If
@@ -297,6 +304,10 @@ Partial Public Class frm_abertura
         Enviar_Email()
         lbl_quantidade_pedidos.Text = "-1"
         Me.Carregar_Pedidos_Novos()
+        Exit Sub
+Falha:
+        WConexao.Close()
+        MsgBox("Sem conexão com base de dados. Tente novamente.", vbInformation, "Conexão falha.")
     End Sub
 
     Private Function CriarComando(ByVal conexaoAdo As ADODB.Connection, ByVal textoSql As String, ByVal ParamArray valores() As Object) As ADODB.Command

@@ -50,6 +50,7 @@ Partial Public Class frm_abertura
 
         Catch ex As Exception
 
+            WConexao.Close()
             MsgBox("Sem conexão com base de dados. Tente novamente.", vbInformation, "Conexão falha.")
 
         End Try
@@ -83,6 +84,7 @@ Partial Public Class frm_abertura
                 Carregar_Pedidos_Novos()
             Catch ex As Exception
 
+                WConexao.Close()
                 MsgBox("Sem conexão com base de dados. Tente novamente.", vbInformation, "Conexão falha.")
 
             End Try
@@ -90,13 +92,13 @@ Partial Public Class frm_abertura
     End Sub
 
     ''' <summary>
-    ''' There is no Try here. A database error, or a label holding text that is not numeric, raises
-    ''' out of this handler.
+    ''' Nothing is caught here. A database error, or a label holding text that is not numeric,
+    ''' raises out of this handler.
     ''' </summary>
     Private Sub bt_finalizar_Click(sender As Object, e As EventArgs) Handles bt_finalizar.Click
 
-        ' Both totals start at 0. Total_Creditos_Acu is never read from the row, so
-        ' credito_acumulado is overwritten with this order's credit alone, not added to it.
+        ' Both totals start at 0 and are read from the client's row, so this order's credit is
+        ' added to meus_creditos and to credito_acumulado.
         Dim Total_Creditos_Pes, Total_Creditos_Acu As Double
 
 
@@ -109,10 +111,13 @@ Partial Public Class frm_abertura
 
             sql = "update delivery_a set status_pedido = '5', pedido_baixado = 'Sim' where chave_unica = @chave_unica"
             WConexao.Open()
-            WComando = New MySqlCommand(sql, WConexao)
-            WComando.Parameters.AddWithValue("@chave_unica", lbl_pedido.Text)
-            WComando.ExecuteNonQuery()
-            WConexao.Close()
+            Try
+                WComando = New MySqlCommand(sql, WConexao)
+                WComando.Parameters.AddWithValue("@chave_unica", lbl_pedido.Text)
+                WComando.ExecuteNonQuery()
+            Finally
+                WConexao.Close()
+            End Try
 
             ' Cashback is only for koomer orders. Link orders update meus_pedidos instead, and any
             ' other origin only gets the email.
@@ -127,6 +132,7 @@ Partial Public Class frm_abertura
                 If TB.RecordCount > 0 Then
 
                     Total_Creditos_Pes = TB.Fields("meus_creditos").Value
+                    Total_Creditos_Acu = TB.Fields("credito_acumulado").Value
 
                     ' A positive credito_acumulado means the client has been credited before, so
                     ' they earn 1%. Otherwise this is the first order and earns 6%. Example:
@@ -253,14 +259,13 @@ Partial Public Class frm_abertura
         ' The address block is skipped entirely when there is no address.
         If endereco_cliente <> "" Then
 
-            ' Addresses are split at 25 characters. 26 to 79 characters print on two lines, the
-            ' second starting at character 26. At 80 or more neither branch runs, so no address
-            ' line is printed.
+            ' Addresses are split at 25 characters. Longer ones print on two lines, the second
+            ' holding characters 26 to 81.
             If Len(endereco_cliente) <= 25 Then 'Esse é pequeno
                 e.Graphics.DrawString("End.", Fonte10, Brushes.Black, 0, vcontador_linha, New StringFormat)
                 e.Graphics.DrawString(endereco_cliente, Fonte10, Brushes.Black, 40 + 2, vcontador_linha, New StringFormat)
                 vcontador_linha = vcontador_linha + 15
-            ElseIf Len(endereco_cliente) > 25 And Len(endereco_cliente) < 80 Then 'Essa impressao esta com 2 linhas
+            ElseIf Len(endereco_cliente) > 25 Then 'Essa impressao esta com 2 linhas
 
                 e.Graphics.DrawString("End.", Fonte10, Brushes.Black, 0, vcontador_linha, New StringFormat)
                 e.Graphics.DrawString(Mid(endereco_cliente, 1, 25), Fonte10, Brushes.Black, 40 + 2, vcontador_linha, New StringFormat)
@@ -346,17 +351,16 @@ Partial Public Class frm_abertura
             Dim x As String
             x = dbg_produto.Rows(i).Cells(1).Value
 
-            ' Names wrap every 19 characters: 1–19, 20–38, 39–57. Names longer than 50 match no
-            ' branch and are not printed.
+            ' Names wrap every 19 characters: 1–19, 20–38, 39–57. Longer names are cut at 57.
             If Len(x) <= 19 Then 'Essa impressao esta com 1 linhas
                 e.Graphics.DrawString(Mid(x, 1, 19).PadRight(19, " "), Fonte10, Brushes.Black, vPos, vcontador_linha, New StringFormat)
 
-            ElseIf Len(x) >= 20 And Len(x) <= 39 Then 'Essa impressao esta com 2 linhas
+            ElseIf Len(x) >= 20 And Len(x) <= 38 Then 'Essa impressao esta com 2 linhas
                 e.Graphics.DrawString(Mid(x, 1, 19).PadRight(19, " "), Fonte10, Brushes.Black, vPos, vcontador_linha, New StringFormat)
                 vcontador_linha = vcontador_linha + 15
                 e.Graphics.DrawString(Mid(x, 20, 19).PadRight(19, " "), Fonte10, Brushes.Black, vPos, vcontador_linha, New StringFormat)
 
-            ElseIf Len(x) >= 40 And Len(x) <= 50 Then 'essa impressao esta com 3 linhas
+            ElseIf Len(x) >= 39 Then 'essa impressao esta com 3 linhas
                 e.Graphics.DrawString(Mid(x, 1, 19).PadRight(19, " "), Fonte10, Brushes.Black, vPos, vcontador_linha, New StringFormat)
                 vcontador_linha = vcontador_linha + 15
                 e.Graphics.DrawString(Mid(x, 20, 19).PadRight(19, " "), Fonte10, Brushes.Black, vPos, vcontador_linha, New StringFormat)
@@ -419,9 +423,7 @@ Partial Public Class frm_abertura
 
         End If
 
-        ' Or evaluates both sides, so lbl_taxa_entrega must be numeric even when the client picks
-        ' up. A zero fee alone also prints the pickup line.
-        If lbl_cliente_retira.Text = "Sim" Or lbl_taxa_entrega.Text = 0 Then
+        If lbl_cliente_retira.Text = "Sim" Then
             e.Graphics.DrawString("O cliente irá retirar o pedido.", Fonte12B, Brushes.Black, 0, vcontador_linha, New StringFormat)
             vcontador_linha = vcontador_linha + 25
         End If
@@ -456,6 +458,7 @@ Partial Public Class frm_abertura
             Dim y1 As Integer = vcontador_linha
             Dim x1 As Integer = 75
             e.Graphics.DrawImage(imageAsBgPic, x1, y1)
+            imageAsBgPic.Dispose()
             y1 = 240
             x1 = 300
 

@@ -269,7 +269,7 @@ Partial Public Class frm_abertura
 
             For i = 0 To dbg_produto.RowCount - 1
                 ' Once enabled, this stays in force for the rest of the procedure. Errors from
-                ' empty grid cells are passed over, and so is a failure in Smtp_Server.Send.
+                ' empty grid cells are passed over.
                 On Error Resume Next
                 ' Rows with an empty description are skipped. PadLeft only widens the text and
                 ' never cuts longer values.
@@ -299,7 +299,14 @@ Partial Public Class frm_abertura
             ' 30000 ms is 30 seconds.
             Smtp_Server.Timeout = 30000
 
+            On Error Resume Next
+            Err.Clear()
             Smtp_Server.Send(Correio)
+            If Err.Number <> 0 Then
+                MsgBox("Não foi possível enviar o e-mail ao cliente.", vbInformation, "Aviso")
+            End If
+            Smtp_Server.Dispose()
+            Correio.Dispose()
 
         End If
 
@@ -329,7 +336,7 @@ Partial Public Class frm_abertura
 
         Dim strArgument As String
 
-        strArgument = "https://api.whatsapp.com/send?phone=" & vTelefone & "&Olá. Tudo bem?"
+        strArgument = "https://api.whatsapp.com/send?phone=" & vTelefone & "&text=Olá. Tudo bem?"
 
         Process.Start(strArgument)
 

@@ -105,6 +105,7 @@ Partial Public Class frm_abertura
             response.Close()
 
         End If
+        TB.Close()
     End Sub
 
     Private Function Criar_Comando(sql As String, valor As String) As ADODB.Command
@@ -181,6 +182,7 @@ Partial Public Class frm_abertura
             End If
 
         End If
+        TB.Close()
 
 
         TB = New ADODB.Recordset
@@ -270,7 +272,6 @@ Partial Public Class frm_abertura
                 End
             End If
         End If
-        ' Only the last recordset opened is closed here.
         TB.Close()
 
         Me.lbl_data.Text = Format(Now, "dd/MM/yyyy")
@@ -324,90 +325,98 @@ Partial Public Class frm_abertura
         ' handler. Changing that wording in one place and not the other stops all loading.
         If bt_status_restaurante.Text = "RESTAURANTE ABERTO" Then
             WConexao.Open()
+            Try
 
-            Dim TotalLinhas As Integer
-            '---------------------mudança para mysql
-            Dim RestaurantesCount As String = "SELECT COUNT(*) FROM delivery_a WHERE status_pedido = '0' and id_restaurante = @id_restaurante"
-            Using cmdTotalLinhas = New MySqlCommand(RestaurantesCount, WConexao)
-                cmdTotalLinhas.Parameters.AddWithValue("@id_restaurante", Me.lbl_cod_empresa.Text)
-                TotalLinhas = Convert.ToInt32(cmdTotalLinhas.ExecuteScalar)
-            End Using
-            '------------------ Finalização da mudança.
-            If TotalLinhas > Me.lbl_quantidade_pedidos.Text Then
-                ' The list shows every order that is not refused (1) or finished (5), while the
-                ' count that triggers a rebuild only covers new orders (0).
-                sql = "Select * from delivery_a where status_pedido <> '5' and status_pedido <> '1' and id_restaurante = @id_restaurante"
-                Dim imgStatus As Image
-                Using cmd_select = New MySqlCommand(sql, WConexao)
-                    cmd_select.Parameters.AddWithValue("@id_restaurante", Me.lbl_cod_empresa.Text)
-
-                    Using SDR As MySqlDataReader = cmd_select.ExecuteReader
-                        ' Cleared only once a new row set has been fetched, so the list is never
-                        ' left empty between the clear and the rebuild.
-                        flow_pedidos.Controls.Clear()
-
-                        Do While SDR.Read
-
-                            Dim vChaveUnica As String = SDR("chave_unica").ToString()
-                            Dim vNomeCliente As String = SDR("nome_cliente").ToString()
-                            Dim vTelefoneCliente As String = SDR("telefone_cliente").ToString()
-                            Dim vStatus As String = SDR("status_pedido").ToString()
-
-                            Dim newlabel As Label = New Label()
-                            With newlabel
-                                .Size = New Drawing.Size(288, 85)
-                                AddHandler newlabel.Click, AddressOf Label_Click
-                                AddHandler newlabel.DoubleClick, AddressOf Label_DoubleClick
-                                .TextAlign = ContentAlignment.MiddleLeft
-                                .Font = New Drawing.Font(newlabel.Font, FontStyle.Bold)
-                                .Font = New Drawing.Font(newlabel.Font.Size, 10)
-                                .BorderStyle = BorderStyle.None
-                                .FlatStyle = FlatStyle.Flat
-                                ' Chr(13) puts the key, name and phone on separate lines within
-                                ' the fixed 288x85 label.
-                                .Text = vChaveUnica & Chr(13) & vNomeCliente & Chr(13) & vTelefoneCliente
-                                .Visible = True
-                                ' The order key doubles as the control name, which Label_Click
-                                ' reads back to select the order.
-                                .Name = vChaveUnica
-                                .ImageAlign = ContentAlignment.MiddleRight
-                                ' The status string is compared with numbers, so VB converts it
-                                ' numerically. A non-numeric status raises an error here.
-                                If vStatus = 0 Then
-                                    imgStatus = Image.FromFile("c:\Evrevo\img_espera.jpg")
-                                    .Image = imgStatus
-                                    lbl_quantidade_pedidos.Text = lbl_quantidade_pedidos.Text + 1
-                                ElseIf vStatus = 1 Then
-                                    imgStatus = Image.FromFile("c:\Evrevo\img_recusado.jpg")
-                                    .Image = imgStatus
-                                ElseIf vStatus = 2 Or vStatus = 3 Then
-                                    imgStatus = Image.FromFile("c:\Evrevo\img_preparo.jpg")
-                                    .Image = imgStatus
-                                ElseIf vStatus = 4 Then
-                                    imgStatus = Image.FromFile("c:\Evrevo\img_Transporte.jpg")
-                                    .Image = imgStatus
-                                ElseIf vStatus = 5 Then
-                                    imgStatus = Image.FromFile("c:\Evrevo\img_Finalizado.jpg")
-                                    .Image = imgStatus
-
-                                End If
-
-                            End With
-                            flow_pedidos.Controls.Add(newlabel)
-                            vContadorPedido += 1
-
-
-                        Loop
-                    End Using
-                    Me.bt_aceitar.Enabled = True
+                Dim TotalLinhas As Integer
+                '---------------------mudança para mysql
+                Dim RestaurantesCount As String = "SELECT COUNT(*) FROM delivery_a WHERE status_pedido = '0' and id_restaurante = @id_restaurante"
+                Using cmdTotalLinhas = New MySqlCommand(RestaurantesCount, WConexao)
+                    cmdTotalLinhas.Parameters.AddWithValue("@id_restaurante", Me.lbl_cod_empresa.Text)
+                    TotalLinhas = Convert.ToInt32(cmdTotalLinhas.ExecuteScalar)
                 End Using
+                '------------------ Finalização da mudança.
+                If TotalLinhas > Me.lbl_quantidade_pedidos.Text Then
+                    ' The list shows every order that is not refused (1) or finished (5), while the
+                    ' count that triggers a rebuild only covers new orders (0).
+                    sql = "Select * from delivery_a where status_pedido <> '5' and status_pedido <> '1' and id_restaurante = @id_restaurante"
+                    Dim imgStatus As Image
+                    Using cmd_select = New MySqlCommand(sql, WConexao)
+                        cmd_select.Parameters.AddWithValue("@id_restaurante", Me.lbl_cod_empresa.Text)
+
+                        Using SDR As MySqlDataReader = cmd_select.ExecuteReader
+                            ' Cleared only once a new row set has been fetched, so the list is never
+                            ' left empty between the clear and the rebuild. The old labels and their
+                            ' images are released.
+                            For Each antigo As Label In flow_pedidos.Controls.OfType(Of Label).ToArray()
+                                If antigo.Image IsNot Nothing Then antigo.Image.Dispose()
+                                antigo.Dispose()
+                            Next
+                            flow_pedidos.Controls.Clear()
+
+                            Do While SDR.Read
+
+                                Dim vChaveUnica As String = SDR("chave_unica").ToString()
+                                Dim vNomeCliente As String = SDR("nome_cliente").ToString()
+                                Dim vTelefoneCliente As String = SDR("telefone_cliente").ToString()
+                                Dim vStatus As String = SDR("status_pedido").ToString()
+
+                                Dim newlabel As Label = New Label()
+                                With newlabel
+                                    .Size = New Drawing.Size(288, 85)
+                                    AddHandler newlabel.Click, AddressOf Label_Click
+                                    AddHandler newlabel.DoubleClick, AddressOf Label_DoubleClick
+                                    .TextAlign = ContentAlignment.MiddleLeft
+                                    .Font = New Drawing.Font(newlabel.Font, FontStyle.Bold)
+                                    .Font = New Drawing.Font(newlabel.Font.FontFamily, 10, newlabel.Font.Style)
+                                    .BorderStyle = BorderStyle.None
+                                    .FlatStyle = FlatStyle.Flat
+                                    ' Chr(13) puts the key, name and phone on separate lines within
+                                    ' the fixed 288x85 label.
+                                    .Text = vChaveUnica & Chr(13) & vNomeCliente & Chr(13) & vTelefoneCliente
+                                    .Visible = True
+                                    ' The order key doubles as the control name, which Label_Click
+                                    ' reads back to select the order.
+                                    .Name = vChaveUnica
+                                    .ImageAlign = ContentAlignment.MiddleRight
+                                    ' The status string is compared with numbers, so VB converts it
+                                    ' numerically. A non-numeric status raises an error here.
+                                    If vStatus = 0 Then
+                                        imgStatus = Image.FromFile("c:\Evrevo\img_espera.jpg")
+                                        .Image = imgStatus
+                                        lbl_quantidade_pedidos.Text = lbl_quantidade_pedidos.Text + 1
+                                    ElseIf vStatus = 1 Then
+                                        imgStatus = Image.FromFile("c:\Evrevo\img_recusado.jpg")
+                                        .Image = imgStatus
+                                    ElseIf vStatus = 2 Or vStatus = 3 Then
+                                        imgStatus = Image.FromFile("c:\Evrevo\img_preparo.jpg")
+                                        .Image = imgStatus
+                                    ElseIf vStatus = 4 Then
+                                        imgStatus = Image.FromFile("c:\Evrevo\img_Transporte.jpg")
+                                        .Image = imgStatus
+                                    ElseIf vStatus = 5 Then
+                                        imgStatus = Image.FromFile("c:\Evrevo\img_Finalizado.jpg")
+                                        .Image = imgStatus
+
+                                    End If
+
+                                End With
+                                flow_pedidos.Controls.Add(newlabel)
+                                vContadorPedido += 1
 
 
-            End If
-            ' Overwrites whatever the loop added to this label, so it always ends up holding the
-            ' status-0 count read at the start of this call.
-            Me.lbl_quantidade_pedidos.Text = TotalLinhas
-            WConexao.Close()
+                            Loop
+                        End Using
+                        Me.bt_aceitar.Enabled = True
+                    End Using
+
+
+                End If
+                ' Overwrites whatever the loop added to this label, so it always ends up holding the
+                ' status-0 count read at the start of this call.
+                Me.lbl_quantidade_pedidos.Text = TotalLinhas
+            Finally
+                WConexao.Close()
+            End Try
         End If
     End Sub
 

@@ -22,10 +22,9 @@ Public Class frm_cad_chamar_motoboy
     End Function
 
     Private Sub bt_chamar_Click(sender As Object, e As EventArgs) Handles bt_chamar.Click
-        ' With On Error Resume Next, a failing statement does not stop this method. Execution goes
-        ' on to the next line, so later steps run with whatever values earlier steps managed to
-        ' set.
-        On Error Resume Next
+        ' Until the service row is written, a failing statement (a fee that is not a number, a
+        ' failed query or insert) goes to Falha, and the request is not reported as made.
+        On Error GoTo Falha
         Dim wCodigo As Integer
 
         ' CDbl reads the label with the current culture, so "0,00" parses as zero. A zero or
@@ -109,14 +108,14 @@ Public Class frm_cad_chamar_motoboy
                 Dim vcliente_id As Integer
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = 3
-                ' The client just inserted is taken to be the last row returned for this company.
-                ' If no row comes back, vcliente_id stays 0 and the service row is written with
-                ' client 0.
-                TBPesq.Open("Select * from tbl_cliente where cliente_id_empresa = '" & wCodigo & "'", ConexaoKL, 2, 3)
+                ' The client just inserted on this connection. If no row comes back, vcliente_id
+                ' stays 0 and the service row is written with client 0.
+                TBPesq.Open("Select * from tbl_cliente where cliente_id = LAST_INSERT_ID()", ConexaoKL, 2, 3)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveLast()
                     vcliente_id = TBPesq.Fields("cliente_id").Value
                 End If
+                TBPesq.Close()
 
                 Dim servico_data_hora As String
                 ' The 24-hour yyyy-MM-dd HH:mm:ss layout is the text form MySQL accepts for a
@@ -173,8 +172,8 @@ Public Class frm_cad_chamar_motoboy
                 & " '" & servico_data_hora & "'," _
                 & "'" & Texto_Sql(wEndereco_Entrega) & "', " _
                 & "'" & servico_km_distancia & "', " _
-                & "'" & vServico_valor_servico & "'," _
-                & "'" & servico_valor_liquido & "', " _
+                & "'" & Replace(vServico_valor_servico, ",", ".") & "'," _
+                & "'" & Replace(servico_valor_liquido, ",", ".") & "', " _
                 & "'" & servico_detalhes & "', " _
                 & "'" & servico_aceito & "'," _
                 & "'" & servico_coletado & "'," _
@@ -195,12 +194,13 @@ Public Class frm_cad_chamar_motoboy
 
                 TB = New ADODB.Recordset
                 TB.CursorLocation = 3
-                ' Only the first returned row's token_push is sent. Other couriers with a device
-                ' are not notified by this call.
-                TB.Open("Select * from tbl_motoboy where device_motoboy <> ''", ConexaoKL, 2, 3)
+                ' Every courier who is working and has a device gets the push.
+                TB.Open("Select * from tbl_motoboy where device_motoboy <> '' and trabalhando_motoboy = '1'", ConexaoKL, 2, 3)
 
-                If TB.RecordCount > 0 Then
-                    TB.MoveFirst()
+                Do While Not TB.EOF
+                    ' The service is written: a failed push neither stops the others nor undoes
+                    ' the request.
+                    On Error Resume Next
                     Dim token_push As String = TB.Fields("token_push").Value
 
                     Dim postData = "device_motoboy=" & token_push & "&motoboy_nome=" & "Joao" & "&titulo=" & "Tem entrega esperando." & "&mensagem=" & "Tem entrega esperando. Abra o aplicativo e verifique"
@@ -226,7 +226,9 @@ Public Class frm_cad_chamar_motoboy
                     dataStream.Close()
                     response.Close()
 
-                End If
+                    TB.MoveNext()
+                Loop
+                TB.Close()
 
 
                 MsgBox("Aguarde o motoboy.", MsgBoxStyle.Information, "Aguarde.")
@@ -241,7 +243,9 @@ Public Class frm_cad_chamar_motoboy
         Else
             MsgBox("Valor da taxa de entrega incorreta", MsgBoxStyle.Information, "Informação.")
         End If
-
+        Exit Sub
+Falha:
+        MsgBox("Não foi possível chamar o motoboy. Tente novamente.", MsgBoxStyle.Information, "Informação.")
     End Sub
     Private Sub frm_cad_chamar_motoboy_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Gerar_Motoboys_On_line()
@@ -270,6 +274,7 @@ Public Class frm_cad_chamar_motoboy
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
 

@@ -163,7 +163,7 @@ Partial Class frm_cad_divulgacao
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(104, 14)
         Me.Label4.TabIndex = 68
-        Me.Label4.Text = "Data de emissão"
+        Me.Label4.Text = "Data agendada"
         '
         'lbl_n_push
         '

@@ -35,6 +35,7 @@ Public Class frm_cad_divulgacao
         ' Cost is count times vVALOR_MENSAGEM, formatted by the current culture; for example 40 ×
         ' 0,25 shows "10".
         lbl_valor_meus_clientes.Text = (CInt(lbl_n_meus_clientes.Text) * vVALOR_MENSAGEM)
+        TB.Close()
 
 
         TB = New ADODB.Recordset
@@ -44,12 +45,14 @@ Public Class frm_cad_divulgacao
         TB.Open("Select * from cliente where cidade_cliente = '" & TextoSql(vCIDADE_RESTAURANTE) & "' and token_push <> '" & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         lbl_n_push.Text = TB.RecordCount
         lbl_valor_push.Text = (CInt(lbl_n_push.Text) * vVALOR_MENSAGEM)
+        TB.Close()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from cliente where cidade_cliente = '" & TextoSql(vCIDADE_RESTAURANTE) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         lbl_n_geral.Text = TB.RecordCount
         lbl_valor_geral.Text = (CInt(lbl_n_geral.Text) * vVALOR_MENSAGEM)
+        TB.Close()
 
     End Sub
 
@@ -82,20 +85,23 @@ Public Class frm_cad_divulgacao
         sql = "insert into divulgacao (data_solicitacao,id_restaurante,nome_restaurante,mensagem,valor,status,data_agendada,tipo,aprovado) values (@data_solicitacao, @id_restaurante, @nome_restaurante, @mensagem, @valor, '0', @data_agendada, @tipo, '0')"
 
         WConexao.Open()
+        Try
 
-        Wcomando = New MySqlCommand(sql, WConexao)
-        ' Dates are sent as yyyy/MM/dd text, so the time of day is dropped.
-        Wcomando.Parameters.AddWithValue("@data_solicitacao", Format(dt_data_emissao.Value, "yyyy/MM/dd"))
-        Wcomando.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
-        Wcomando.Parameters.AddWithValue("@nome_restaurante", frm_abertura.lbl_nome_empresa.Text)
-        Wcomando.Parameters.AddWithValue("@mensagem", txt_mensagem.Text)
-        ' A culture-formatted Double may use a comma decimal, which is swapped for a dot so MySQL
-        ' reads it; for example "10,5" is sent as "10.5".
-        Wcomando.Parameters.AddWithValue("@valor", Replace(vValor, ",", "."))
-        Wcomando.Parameters.AddWithValue("@data_agendada", Format(dt_data_agendada.Value, "yyyy/MM/dd"))
-        Wcomando.Parameters.AddWithValue("@tipo", vTipo_Abrangencia & "")
-        Wcomando.ExecuteNonQuery()
-        WConexao.Close()
+            Wcomando = New MySqlCommand(sql, WConexao)
+            ' Dates are sent as yyyy/MM/dd text, so the time of day is dropped.
+            Wcomando.Parameters.AddWithValue("@data_solicitacao", Format(dt_data_emissao.Value, "yyyy/MM/dd"))
+            Wcomando.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
+            Wcomando.Parameters.AddWithValue("@nome_restaurante", frm_abertura.lbl_nome_empresa.Text)
+            Wcomando.Parameters.AddWithValue("@mensagem", txt_mensagem.Text)
+            ' A culture-formatted Double may use a comma decimal, which is swapped for a dot so MySQL
+            ' reads it; for example "10,5" is sent as "10.5".
+            Wcomando.Parameters.AddWithValue("@valor", Replace(vValor, ",", "."))
+            Wcomando.Parameters.AddWithValue("@data_agendada", Format(dt_data_agendada.Value, "yyyy/MM/dd"))
+            Wcomando.Parameters.AddWithValue("@tipo", vTipo_Abrangencia & "")
+            Wcomando.ExecuteNonQuery()
+        Finally
+            WConexao.Close()
+        End Try
 
         Rotina_Limpar_Form()
         MsgBox("Sua divulgação foi enviada para aprovação.", vbInformation, "Informação.")

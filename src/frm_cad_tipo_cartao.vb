@@ -39,14 +39,17 @@ Public Class frm_cad_tipo_cartao
                     Exit Sub
                 Case Else
                     WConexao.Open()
-                    ' Rows are matched by exact description within this restaurant, so every
-                    ' matching row is removed, not just one.
-                    Dim sql As String = "delete from tp_cartao where id_restaurante = @id_restaurante and descricao_tp_cartao = @descricao"
-                    WComando = New MySqlCommand(sql, WConexao)
-                    WComando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
-                    WComando.Parameters.AddWithValue("@descricao", txt_descricao.Text)
-                    WComando.ExecuteNonQuery()
-                    WConexao.Close()
+                    Try
+                        ' Rows are matched by exact description within this restaurant, so every
+                        ' matching row is removed, not just one.
+                        Dim sql As String = "delete from tp_cartao where id_restaurante = @id_restaurante and descricao_tp_cartao = @descricao"
+                        WComando = New MySqlCommand(sql, WConexao)
+                        WComando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
+                        WComando.Parameters.AddWithValue("@descricao", txt_descricao.Text)
+                        WComando.ExecuteNonQuery()
+                    Finally
+                        WConexao.Close()
+                    End Try
                     Limpar_Tipos_Cartao()
             End Select
         End If
@@ -71,12 +74,15 @@ Public Class frm_cad_tipo_cartao
         If txt_descricao.Text <> "" Then
             sql = "insert into tp_cartao (id_restaurante,descricao_tp_cartao) values (@id_restaurante,@descricao)"
             WConexao.Open()
-            WComando = New MySqlCommand(sql, WConexao)
-            WComando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
-            ' The box accepts at most 30 characters through its MaxLength.
-            WComando.Parameters.AddWithValue("@descricao", txt_descricao.Text)
-            WComando.ExecuteNonQuery()
-            WConexao.Close()
+            Try
+                WComando = New MySqlCommand(sql, WConexao)
+                WComando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
+                ' The box accepts at most 30 characters through its MaxLength.
+                WComando.Parameters.AddWithValue("@descricao", txt_descricao.Text)
+                WComando.ExecuteNonQuery()
+            Finally
+                WConexao.Close()
+            End Try
             Call Limpar_Tipos_Cartao()
         Else
             MsgBox("Informe uma descrição do cartão.", vbCritical, "Erro.")

@@ -18,6 +18,8 @@ Public Class frm_pausar_adicionais
         ' Cleared first so each search replaces the rows instead of appending to them.
         dbg_pesquisa.Rows.Clear()
         WConexao.Open()
+        ' A failed query or row read goes to Fechar, which closes the shared connection.
+        On Error GoTo Fechar
         ' Matches every description that sorts at or after the typed text, not a substring; empty
         ' text lists all. Sorting on venda_pausada puts 'N' rows before 'S' rows.
         sql = "Select id_adicional, descricao_adicional, valor_adicional, venda_pausada from produto_adicional where descricao_adicional >= @pesquisa and id_restaurante = @empresa order by venda_pausada,descricao_adicional"
@@ -53,7 +55,10 @@ Public Class frm_pausar_adicionais
 
         Next
 
-
+        Exit Sub
+Fechar:
+        WConexao.Close()
+        Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     Private Sub bt_acao_Click(sender As Object, e As EventArgs) Handles bt_acao.Click
@@ -67,13 +72,16 @@ Public Class frm_pausar_adicionais
         End If
 
         WConexao.Open()
-        sql = "update produto_adicional set venda_pausada = @situacao where id_adicional = @id_adicional and id_restaurante = @empresa"
-        Dim comando As New MySqlCommand(sql, WConexao)
-        comando.Parameters.AddWithValue("@situacao", situacao)
-        comando.Parameters.AddWithValue("@id_adicional", lbl_id_produto.Text)
-        comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
-        comando.ExecuteNonQuery()
-        WConexao.Close()
+        Try
+            sql = "update produto_adicional set venda_pausada = @situacao where id_adicional = @id_adicional and id_restaurante = @empresa"
+            Dim comando As New MySqlCommand(sql, WConexao)
+            comando.Parameters.AddWithValue("@situacao", situacao)
+            comando.Parameters.AddWithValue("@id_adicional", lbl_id_produto.Text)
+            comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
+            comando.ExecuteNonQuery()
+        Finally
+            WConexao.Close()
+        End Try
 
         ' With the labels cleared, pressing the button again before choosing a row sends an empty
         ' id.
@@ -105,11 +113,14 @@ Public Class frm_pausar_adicionais
 
 
             WConexao.Open()
-            sql = "update produto_adicional set venda_pausada = 'N' where id_restaurante = @empresa"
-            Dim comando As New MySqlCommand(sql, WConexao)
-            comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
-            comando.ExecuteNonQuery()
-            WConexao.Close()
+            Try
+                sql = "update produto_adicional set venda_pausada = 'N' where id_restaurante = @empresa"
+                Dim comando As New MySqlCommand(sql, WConexao)
+                comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
+                comando.ExecuteNonQuery()
+            Finally
+                WConexao.Close()
+            End Try
 
             Call Pesquisar_adicional()
         End If
@@ -124,11 +135,14 @@ Public Class frm_pausar_adicionais
 
 
             WConexao.Open()
-            sql = "update produto_adicional set venda_pausada = 'S' where id_restaurante = @empresa"
-            Dim comando As New MySqlCommand(sql, WConexao)
-            comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
-            comando.ExecuteNonQuery()
-            WConexao.Close()
+            Try
+                sql = "update produto_adicional set venda_pausada = 'S' where id_restaurante = @empresa"
+                Dim comando As New MySqlCommand(sql, WConexao)
+                comando.Parameters.AddWithValue("@empresa", lbl_cod_empresa.Text)
+                comando.ExecuteNonQuery()
+            Finally
+                WConexao.Close()
+            End Try
 
             Call Pesquisar_adicional()
         End If

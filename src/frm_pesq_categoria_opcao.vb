@@ -16,22 +16,25 @@ Public Class frm_pesq_categoria_opcao
         ' Clearing first keeps a reload from duplicating rows.
         dbg_pesquisa_categoria.Rows.Clear()
         WConexao.Open()
-        sql = "Select id_categoria, descricao_categoria from categoria_opcao where id_restaurante = @id_restaurante"
-        Dim comando As New MySql.Data.MySqlClient.MySqlCommand(sql, WConexao)
-        ' Lists only categories of the restaurant whose code is shown on the opening form.
-        comando.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
-        Dim leitor As MySql.Data.MySqlClient.MySqlDataReader
-        leitor = comando.ExecuteReader
-        While leitor.Read
-            codigoDaOpcao = leitor.GetString(0)
-            DescricaoDaOpcao = leitor.GetString(1)
-            ' Array order must match the grid columns: code, then description.
-            Dim row As String() = New String() {codigoDaOpcao, DescricaoDaOpcao}
-            dbg_pesquisa_categoria.Rows.Add(row)
-        End While
-        ' The reader is closed before the shared connection.
-        leitor.Close()
-        WConexao.Close()
+        Try
+            sql = "Select id_categoria, descricao_categoria from categoria_opcao where id_restaurante = @id_restaurante"
+            Dim comando As New MySql.Data.MySqlClient.MySqlCommand(sql, WConexao)
+            ' Lists only categories of the restaurant whose code is shown on the opening form.
+            comando.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
+            Dim leitor As MySql.Data.MySqlClient.MySqlDataReader
+            leitor = comando.ExecuteReader
+            While leitor.Read
+                codigoDaOpcao = leitor.GetString(0)
+                DescricaoDaOpcao = leitor.GetString(1)
+                ' Array order must match the grid columns: code, then description.
+                Dim row As String() = New String() {codigoDaOpcao, DescricaoDaOpcao}
+                dbg_pesquisa_categoria.Rows.Add(row)
+            End While
+            ' The reader is closed before the shared connection.
+            leitor.Close()
+        Finally
+            WConexao.Close()
+        End Try
     End Sub
 
     Private Sub frm_pesq_categoria_opcao_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown

@@ -38,34 +38,37 @@ Public Class frm_pesq_divulgacao
         ' WConexao must be closed on entry, because Open fails on a connection that is already
         ' open.
         WConexao.Open()
+        Try
 
-        ' The select list order is read back by position in the loop below.
-        sql = "Select data_solicitacao,mensagem,tipo,valor,aprovado,data_agendada,status from divulgacao where id_restaurante = @id_restaurante"
-        Dim cmd As MySqlCommand = New MySqlCommand(sql, WConexao)
-        cmd.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
-        Dim MyReader = cmd.ExecuteReader()
+            ' The select list order is read back by position in the loop below.
+            sql = "Select data_solicitacao,mensagem,tipo,valor,aprovado,data_agendada,status from divulgacao where id_restaurante = @id_restaurante"
+            Dim cmd As MySqlCommand = New MySqlCommand(sql, WConexao)
+            cmd.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
+            Dim MyReader = cmd.ExecuteReader()
 
 
-        While (MyReader.Read())
+            While (MyReader.Read())
 
-            Dim Data_Soli As String = MyReader.GetString(0)
-            Dim mensa As String = MyReader.GetString(1)
-            Dim tp As String = MyReader.GetString(2)
-            Dim vale As Decimal = CDec(MyReader.GetString(3))
-            Dim aprov As String = MyReader.GetString(4)
-            Dim agen As String = MyReader.GetString(5)
-            Dim sta As String = MyReader.GetString(6)
+                Dim Data_Soli As String = MyReader.GetString(0)
+                Dim mensa As String = MyReader.GetString(1)
+                Dim tp As String = MyReader.GetString(2)
+                Dim vale As Decimal = CDec(MyReader.GetString(3))
+                Dim aprov As String = MyReader.GetString(4)
+                Dim agen As String = MyReader.GetString(5)
+                Dim sta As String = MyReader.GetString(6)
 
-            ' This order must match the grid columns: date, message, type, value, approval,
-            ' scheduled date, status.
-            Dim linha() As String = {Data_Soli, mensa, tp, CStr(vale), aprov, agen, sta}
+                ' This order must match the grid columns: date, message, type, value, approval,
+                ' scheduled date, status.
+                Dim linha() As String = {Data_Soli, mensa, tp, CStr(vale), aprov, agen, sta}
 
-            dbg_pesquisa.Rows.Add(linha)
+                dbg_pesquisa.Rows.Add(linha)
 
-        End While
+            End While
 
-        MyReader.Close()
-        WConexao.Close()
+            MyReader.Close()
+        Finally
+            WConexao.Close()
+        End Try
 
     End Sub
 

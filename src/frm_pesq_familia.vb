@@ -34,20 +34,23 @@ Public Class frm_pesq_familia
         dbg_pesquisa_familia.Rows.Clear()
         ' WConexao is shared, so it must be closed on entry; it is closed again after reading.
         WConexao.Open()
-        sql = "Select id_familia,descricao_familia,aparecer_app from familia where id_restaurante = @id_restaurante"
-        Dim cmd As New MySqlCommand(sql, WConexao)
-        cmd.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
-        Dim dr As MySqlDataReader = cmd.ExecuteReader()
-        While dr.Read()
-            Dim codigo = dr.GetString(0)
-            Dim descricao = dr.GetString(1)
-            Dim aplicativo = dr.GetString(2)
-            ' Array order must match the grid columns: code, description, app flag.
-            Dim srrow As String() = New String() {codigo, descricao, aplicativo}
-            dbg_pesquisa_familia.Rows.Add(srrow)
-        End While
-        dr.Close()
-        WConexao.Close()
+        Try
+            sql = "Select id_familia,descricao_familia,aparecer_app from familia where id_restaurante = @id_restaurante"
+            Dim cmd As New MySqlCommand(sql, WConexao)
+            cmd.Parameters.AddWithValue("@id_restaurante", frm_abertura.lbl_cod_empresa.Text)
+            Dim dr As MySqlDataReader = cmd.ExecuteReader()
+            While dr.Read()
+                Dim codigo = dr.GetString(0)
+                Dim descricao = dr.GetString(1)
+                Dim aplicativo = dr.GetString(2)
+                ' Array order must match the grid columns: code, description, app flag.
+                Dim srrow As String() = New String() {codigo, descricao, aplicativo}
+                dbg_pesquisa_familia.Rows.Add(srrow)
+            End While
+            dr.Close()
+        Finally
+            WConexao.Close()
+        End Try
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click

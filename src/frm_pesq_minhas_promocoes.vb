@@ -28,32 +28,35 @@ Public Class frm_pesq_minhas_promocoes
         ' WConexao must be closed on entry, since Open throws on a connection that is already
         ' open; it is closed again at the end so the next call can reopen it.
         WConexao.Open()
-        'SQL 
-        sql = "Select data_solicitacao,id_produto,nome_produto,valor_original,valor_promocao,aprovado,data_validade,status from promocao where id_restaurante = @id_restaurante"
+        Try
+            'SQL 
+            sql = "Select data_solicitacao,id_produto,nome_produto,valor_original,valor_promocao,aprovado,data_validade,status from promocao where id_restaurante = @id_restaurante"
 
-        Dim comando As New MySqlCommand(sql, WConexao)
-        ' Only promotions of the restaurant in vCod_Empresa are listed.
-        comando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
-        Dim leitor As MySqlDataReader = comando.ExecuteReader
-        Dim letradado(7) As String
+            Dim comando As New MySqlCommand(sql, WConexao)
+            ' Only promotions of the restaurant in vCod_Empresa are listed.
+            comando.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
+            Dim leitor As MySqlDataReader = comando.ExecuteReader
+            Dim letradado(7) As String
 
-        While leitor.Read()
-            letradado(0) = leitor.GetString(0) 'data
-            letradado(1) = leitor.GetString(1) 'codigo
-            letradado(2) = leitor.GetString(2) 'produto
-            ' The text is converted to Decimal using the current culture, and "c" formats it as
-            ' that culture's currency, e.g. 12.5 shows as R$ 12,50 under pt-BR.
-            Dim valor_original As Decimal = leitor.GetString(3) 'valor original
-            Dim valor As Decimal = leitor.GetString(4) 'valor
-            letradado(3) = valor_original.ToString("c")
-            letradado(4) = valor.ToString("c")
-            letradado(5) = leitor.GetString(5) 'Aprovado
-            letradado(6) = leitor.GetString(6) 'Data Agendamento
-            letradado(7) = leitor.GetString(7) 'Status
-            Me.dbg_pesquisa.Rows.Add(letradado)
-        End While
-        leitor.Close()
-        WConexao.Close()
+            While leitor.Read()
+                letradado(0) = leitor.GetString(0) 'data
+                letradado(1) = leitor.GetString(1) 'codigo
+                letradado(2) = leitor.GetString(2) 'produto
+                ' The text is converted to Decimal using the current culture, and "c" formats it as
+                ' that culture's currency, e.g. 12.5 shows as R$ 12,50 under pt-BR.
+                Dim valor_original As Decimal = leitor.GetString(3) 'valor original
+                Dim valor As Decimal = leitor.GetString(4) 'valor
+                letradado(3) = valor_original.ToString("c")
+                letradado(4) = valor.ToString("c")
+                letradado(5) = leitor.GetString(5) 'Aprovado
+                letradado(6) = leitor.GetString(6) 'Data Agendamento
+                letradado(7) = leitor.GetString(7) 'Status
+                Me.dbg_pesquisa.Rows.Add(letradado)
+            End While
+            leitor.Close()
+        Finally
+            WConexao.Close()
+        End Try
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click

@@ -15,18 +15,21 @@ Public Class frm_pesq_tp_cartao
         dbg_pesquisa_familia.Rows.Clear()
 
         WConexao.Open()
-        sql = "Select descricao_tp_cartao from tp_cartao where id_restaurante = @id_restaurante"
-        Dim Cmd = New MySqlCommand(sql, WConexao)
-        ' Only card types of the current restaurant are listed.
-        Cmd.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
-        Dim rs As MySqlDataReader = Cmd.ExecuteReader
-        Do While rs.Read = True
-            Dim descricao_cartao As String = rs.GetString(0)
-            Dim str() As String = {descricao_cartao}
-            dbg_pesquisa_familia.Rows.Add(str)
-        Loop
-        rs.Close()
-        WConexao.Close()
+        Try
+            sql = "Select descricao_tp_cartao from tp_cartao where id_restaurante = @id_restaurante"
+            Dim Cmd = New MySqlCommand(sql, WConexao)
+            ' Only card types of the current restaurant are listed.
+            Cmd.Parameters.AddWithValue("@id_restaurante", vCod_Empresa)
+            Dim rs As MySqlDataReader = Cmd.ExecuteReader
+            Do While rs.Read = True
+                Dim descricao_cartao As String = rs.GetString(0)
+                Dim str() As String = {descricao_cartao}
+                dbg_pesquisa_familia.Rows.Add(str)
+            Loop
+            rs.Close()
+        Finally
+            WConexao.Close()
+        End Try
     End Sub
 
     Private Sub dbg_pesquisa_familia_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellContentDoubleClick

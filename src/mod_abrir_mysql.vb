@@ -141,18 +141,18 @@ MyError:
             If Conexao1.State = ObjectStateEnum.adStateOpen Then
                 MyConex.bConex1 = True
                 Conexao_Mysql1 = True
-                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.Banco1 & "  No HOST : " & MyConex.Host1
             Else
-                MyConex.bConex = False
+                MyConex.bConex1 = False
                 Conexao_Mysql1 = False
-                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco1 & "  No HOST : " & MyConex.Host1
             End If
         End With
         Exit Function
 MyError:
-        MyConex.bConex = False
+        MyConex.bConex1 = False
         Conexao_Mysql1 = False
-        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco1 & "  No HOST : " & MyConex.Host1
 
     End Function
 
@@ -175,18 +175,18 @@ MyError:
             If ConexaoK.State = ObjectStateEnum.adStateOpen Then
                 MyConex.bConexK = True
                 Conexao_MysqlK = True
-                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.BancoK & "  No HOST : " & MyConex.HostK
             Else
-                MyConex.bConex = False
+                MyConex.bConexK = False
                 Conexao_MysqlK = False
-                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.BancoK & "  No HOST : " & MyConex.HostK
             End If
         End With
         Exit Function
 MyError:
-        MyConex.bConex = False
+        MyConex.bConexK = False
         Conexao_MysqlK = False
-        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.BancoK & "  No HOST : " & MyConex.HostK
 
     End Function
 
@@ -209,18 +209,18 @@ MyError:
             If ConexaoKL.State = ObjectStateEnum.adStateOpen Then
                 MyConex.bConexKl = True
                 Conexao_MysqlKL = True
-                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.BancoKl & "  No HOST : " & MyConex.HostKl
             Else
-                MyConex.bConex = False
+                MyConex.bConexKl = False
                 Conexao_MysqlKL = False
-                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+                MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.BancoKl & "  No HOST : " & MyConex.HostKl
             End If
         End With
         Exit Function
 MyError:
-        MyConex.bConex = False
+        MyConex.bConexKl = False
         Conexao_MysqlKL = False
-        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host
+        MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & MyConex.BancoKl & "  No HOST : " & MyConex.HostKl
 
     End Function
 

@@ -4,12 +4,9 @@ Imports System.Data
 Imports MySql.Data.MySqlClient
 Module mod_nova_conexao
 
-    Public caminho As String = "server=db.empresa.example;" &
-                        "port=3306;" &
-                        "database=banco_app;" &
-                        "user id=usuario_app;" &
-                        "password=SENHA_AQUI;" &
-                        "allow zero datetime=true"
+    ' Read from the program's .config file (connectionStrings, name "caminho"), so the password
+    ' can be changed there without rebuilding.
+    Public caminho As String = System.Configuration.ConfigurationManager.ConnectionStrings("caminho").ConnectionString
 
     Public WConexao As MySqlConnection
     Public WComando As MySqlCommand

@@ -15,6 +15,13 @@ Public Class TestesInicio
     <Fact>
     Public Sub Conexao_Mysql_informa_a_falha_de_um_servidor_que_nao_existe()
         Abertura()
+        ' A failed slot is marked down by itself; the others keep their state.
+        mod_abrir_mysql.MyConex.PortaK = "1"
+        Assert.False(mod_abrir_mysql.Conexao_MysqlK())
+        mod_abrir_mysql.MyConex.PortaKl = "1"
+        Assert.False(mod_abrir_mysql.Conexao_MysqlKL())
+        Assert.False(mod_abrir_mysql.MyConex.bConexK Or mod_abrir_mysql.MyConex.bConexKl)
+        Assert.True(mod_abrir_mysql.MyConex.bConex)
         mod_abrir_mysql.MyConex.Host = "127.0.0.1"
         mod_abrir_mysql.MyConex.Porta = "1"
         Assert.False(mod_abrir_mysql.Conexao_Mysql())

@@ -9,17 +9,25 @@ Public Class TestesLigacoes
     Public Sub Chamar_motoboy_grava_o_cliente_e_o_servico_da_empresa()
         Dim f = Abertura()
         Dim tamanho = New IO.FileInfo(LogPush).Length
-        Selecionar(f, "1001-0001")
-        Durante(Of frm_cad_chamar_motoboy)(Sub(m) Clicar(m, "bt_chamar_Click"))
-        Responder(DialogResult.OK)
-        Clicar(f, "Button5_Click")
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+        Try
+            Selecionar(f, "1001-0001")
+            Durante(Of frm_cad_chamar_motoboy)(Sub(m) Clicar(m, "bt_chamar_Click"))
+            Responder(DialogResult.OK)
+            Clicar(f, "Button5_Click")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
         Assert.Contains("Aguarde o motoboy", Mensagens.Last())
+        Assert.Equal("4.25", Consultar("select servico_valor_liquido_servico from tbl_servico"))
         Assert.Equal("Maria Souza", Consultar("select cliente_razao_social from tbl_cliente where cliente_id_empresa = 1"))
         Assert.Equal("1,2", Consultar("select servico_array_motoboy from tbl_servico where servico_empresa_id = 1"))
         Assert.Equal(CStr(Consultar("select cliente_id from tbl_cliente")), CStr(Consultar("select servico_cliente_id from tbl_servico")))
         Dim push = PushDesde(tamanho)
         Assert.StartsWith("servidor.example" & vbTab & "/log/aplicativo/envia_push_log.php" & vbTab &
                           "device_motoboy=" & CStr(Consultar("select token_push from tbl_motoboy where motoboy_id = 1")), push)
+        Assert.Contains("device_motoboy=" & CStr(Consultar("select token_push from tbl_motoboy where motoboy_id = 2")), push)
     End Sub
 
     <Fact>

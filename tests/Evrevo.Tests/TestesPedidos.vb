@@ -19,6 +19,15 @@ Public Class TestesPedidos
         Assert.Equal({"1001-0001", "1001-0003", "1001-0004"}, nomes)
         Assert.Contains("Maria Souza", f.flow_pedidos.Controls(0).Text)
         Assert.Equal("1", f.lbl_quantidade_pedidos.Text)
+
+        ' A missing status image fails the refresh, and the shared connection is closed again.
+        IO.File.Move("c:\Evrevo\img_espera.jpg", "espera.jpg")
+        f.lbl_quantidade_pedidos.Text = "-1"
+        Assert.ThrowsAny(Of Exception)(Sub() Chamar(f, "Carregar_Pedidos_Novos"))
+        Assert.Equal(ConnectionState.Closed, mod_nova_conexao.WConexao.State)
+        IO.File.Move("espera.jpg", "c:\Evrevo\img_espera.jpg")
+        Chamar(f, "Carregar_Pedidos_Novos")
+        Assert.Equal(3, f.flow_pedidos.Controls.Count)
     End Sub
 
     <Fact>
@@ -103,7 +112,7 @@ Public Class TestesPedidos
         Selecionar(f, "1001-0001")
         Clicar(f, "bt_finalizar_Click")
         Assert.Equal(4D, CDec(Consultar("select meus_creditos from cliente where id_cliente = 1")))
-        Assert.Equal(0.7D, CDec(Consultar("select credito_acumulado from cliente where id_cliente = 1")))
+        Assert.Equal(4D, CDec(Consultar("select credito_acumulado from cliente where id_cliente = 1")))
     End Sub
 
     <Fact>
@@ -121,6 +130,17 @@ Public Class TestesPedidos
         Assert.Equal("0", Consultar("select status_restaurante from restaurante"))
         Assert.False(f.Timer2.Enabled)
         Assert.Equal(2L, Consultar("select count(*) from log_comercio where id_restaurante = '1001' and nome_restaurante = 'Cantina Boa Mesa'"))
+    End Sub
+
+    <Fact>
+    Public Sub Fechar_o_gestor_grava_o_log_e_fecha_o_restaurante()
+        Dim f = Abertura()
+        Consultar("update restaurante set status_restaurante = '1'")
+        f.lbl_nome_empresa.Text = "Cantina D'Oro"
+        Responder(DialogResult.Yes)
+        Clicar(f, "bt_sair_Click")
+        Assert.Equal("0", Consultar("select status_restaurante from restaurante"))
+        Assert.StartsWith("Gestor FECHADO", CStr(Consultar("select historico from log_comercio where nome_restaurante = 'Cantina D''Oro'")))
     End Sub
 
     <Fact>
@@ -184,11 +204,15 @@ Public Class TestesPedidos
                                                m.lbl_Valor_Taxa_Motoboy.Text = Format(0, "#0.00")
                                                Responder(DialogResult.OK)
                                                Clicar(m, "bt_chamar_Click")
+                                               m.lbl_Valor_Taxa_Motoboy.Text = ""
+                                               Responder(DialogResult.OK)
+                                               Clicar(m, "bt_chamar_Click")
                                                m.Close()
                                            End Sub)
         Clicar(f, "Button5_Click")
         Assert.Equal(Format(5.95, "#0.00"), valor)
-        Assert.Contains("taxa de entrega incorreta", Mensagens.Last())
+        Assert.Contains("taxa de entrega incorreta", Mensagens(Mensagens.Count - 2))
+        Assert.Contains("Não foi possível chamar o motoboy", Mensagens.Last())
         Assert.Equal(0L, Consultar("select count(*) from tbl_servico"))
     End Sub
 

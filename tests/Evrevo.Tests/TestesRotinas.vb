@@ -9,6 +9,8 @@ Public Class TestesRotinas
         Dim arquivo = Path.GetTempFileName()
         File.WriteAllText(arquivo, "1001,2002")
         Assert.Equal({"1001", "2002"}, CType(Class_ler_arquivo.lerArquivo(arquivo, ","), String()))
+        ' The file is released once read.
+        File.Open(arquivo, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
         Dim outro = Path.GetTempFileName()
         File.WriteAllText(outro, "1001")
         Assert.Equal({"1001"}, CType(Class_ler_arquivo.lerArquivo(outro, ","), String()))
