@@ -21,11 +21,11 @@ Public Class TestesPedidos
         Assert.Equal("1", f.lbl_quantidade_pedidos.Text)
 
         ' A missing status image fails the refresh, and the shared connection is closed again.
-        IO.File.Move("c:\Evrevo\img_espera.jpg", "espera.jpg")
+        IO.File.Delete("c:\Evrevo\img_espera.jpg")
         f.lbl_quantidade_pedidos.Text = "-1"
         Assert.ThrowsAny(Of Exception)(Sub() Chamar(f, "Carregar_Pedidos_Novos"))
         Assert.Equal(ConnectionState.Closed, mod_nova_conexao.WConexao.State)
-        IO.File.Move("espera.jpg", "c:\Evrevo\img_espera.jpg")
+        IO.File.Copy(IO.Path.Combine(Raiz, "assets", "branco.jpg"), "c:\Evrevo\img_espera.jpg")
         Chamar(f, "Carregar_Pedidos_Novos")
         Assert.Equal(3, f.flow_pedidos.Controls.Count)
     End Sub
