@@ -27,7 +27,7 @@ DROP DATABASE IF EXISTS evrevo_evrevo;
 DROP DATABASE IF EXISTS QueroMais;
 
 -- ===========================================================================================
--- QueroMais: the till (frm_abertura.2.vb bt_aceitar_Click)
+-- QueroMais: the till (frm_abertura.Consulta_Aceite.vb bt_aceitar_Click)
 -- ===========================================================================================
 CREATE DATABASE QueroMais CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
 USE QueroMais;
