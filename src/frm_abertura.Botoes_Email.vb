@@ -59,7 +59,7 @@ Partial Public Class frm_abertura
         Loop
 
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles bt_status_restaurante.Click
+    Private Sub bt_status_restaurante_Click(sender As Object, e As EventArgs) Handles bt_status_restaurante.Click
         ' The current state is taken from the button text, so these captions must match exactly.
         If bt_status_restaurante.Text = "RESTAURANTE FECHADO" Then
             lbl_quantidade_pedidos.Text = "-1"
@@ -125,7 +125,7 @@ Partial Public Class frm_abertura
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         My.Forms.frm_quem_pausar.Show()
     End Sub
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If lbl_telefone.Text <> "" Then
             My.Forms.cad_observacao_clientes.lbl_telefone_cliente.Text = lbl_telefone.Text
             My.Forms.cad_observacao_clientes.lbl_nome_cliente.Text = lbl_cliente.Text

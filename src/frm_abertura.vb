@@ -145,7 +145,7 @@ Partial Public Class frm_abertura
     End Sub
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_abertura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         WConexao = New MySqlConnection(caminho)
 
         ' DayOfWeek converts to its number as a string, Sunday "0" to Saturday "6". The branches
@@ -423,9 +423,9 @@ Partial Public Class frm_abertura
     Private Sub Label_Click(sender As Object, e As EventArgs)
         ' Cleared first so that a failed cast does not leave the previous order selected.
         vChaveUnica = ""
-        Dim clickedButton As Label = CType(sender, Label)
+        Dim clickedLabel As Label = CType(sender, Label)
 
-        vChaveUnica = clickedButton.Name
+        vChaveUnica = clickedLabel.Name
 
         dbg_produto.Rows.Clear()
         ConsultarPedido()
@@ -439,8 +439,6 @@ Partial Public Class frm_abertura
     ''' </summary>
     Private Sub Label_DoubleClick(sender As Object, e As EventArgs)
         Timer1.Enabled = False
-        Dim clickedButton As Label
-        clickedButton = CType(sender, Label)
         Timer1.Enabled = True
 
     End Sub

@@ -8,7 +8,7 @@ Imports MySql.Data.MySqlClient
 ''' What every test starts from: the seeded database reset, the working folder with the files the
 ''' program reads, and the default instance of frm_abertura in the state the passed licence check
 ''' leaves (Carregar_Dados_Conexao called, the shared connection made, the restaurant's values set).
-''' The licence check itself is not passed: Form1_Load is never run here.
+''' The licence check itself is not passed: frm_abertura_Load is never run here.
 ''' </summary>
 Public Module Ambiente
 

@@ -59,7 +59,7 @@ Public Class TestesLigacoes
     Public Sub Observacao_do_cliente_e_gravada_com_o_codigo_do_restaurante()
         Dim f = Abertura()
         Selecionar(f, "1001-0002")
-        Clicar(f, "Button2_Click_1")
+        Clicar(f, "Button2_Click")
         Dim obs = Forms.cad_observacao_clientes
         Assert.Equal("1001", obs.lbl_cod_empresa.Text)
         obs.txt_observacao.Text = "Portão azul"

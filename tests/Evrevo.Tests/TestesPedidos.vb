@@ -119,13 +119,13 @@ Public Class TestesPedidos
     Public Sub Abrir_e_fechar_o_restaurante_grava_o_status_e_o_log()
         Dim f = Abertura()
         f.bt_status_restaurante.Text = "RESTAURANTE FECHADO"
-        Clicar(f, "Button2_Click")
+        Clicar(f, "bt_status_restaurante_Click")
         Assert.Equal("RESTAURANTE ABERTO", f.bt_status_restaurante.Text)
         Assert.Equal("1", Consultar("select status_restaurante from restaurante"))
         Assert.Equal(4, f.flow_pedidos.Controls.Count)
 
         f.Timer2.Enabled = True
-        Clicar(f, "Button2_Click")
+        Clicar(f, "bt_status_restaurante_Click")
         Assert.Equal("RESTAURANTE FECHADO", f.bt_status_restaurante.Text)
         Assert.Equal("0", Consultar("select status_restaurante from restaurante"))
         Assert.False(f.Timer2.Enabled)
@@ -153,7 +153,7 @@ Public Class TestesPedidos
                                      mensagem = m.lbl_mensagem.Text
                                      m.Close()
                                  End Sub)
-        Clicar(f, "Button2_Click")
+        Clicar(f, "bt_status_restaurante_Click")
         Assert.Contains("Não existem produtos", mensagem)
         Assert.Equal("RESTAURANTE FECHADO", f.bt_status_restaurante.Text)
         Assert.Equal("0", Consultar("select status_restaurante from restaurante"))

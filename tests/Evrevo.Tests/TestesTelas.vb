@@ -9,7 +9,7 @@ Public Class TestesTelas
     Public Sub Observacoes_do_cliente_sao_listadas_e_sem_telefone_nada_e_gravado()
         Dim f = Abertura()
         Selecionar(f, "1001-0001")
-        Clicar(f, "Button2_Click_1")
+        Clicar(f, "Button2_Click")
         Dim obs = Forms.cad_observacao_clientes
         Assert.Equal("Entregar pelo portão lateral.", CStr(obs.dbg_pesquisa.Rows(0).Cells(1).Value))
         Assert.Equal(Format(Today.AddDays(-5), "dd/MM/yyyy"), CStr(obs.dbg_pesquisa.Rows(0).Cells(0).Value))
@@ -23,7 +23,7 @@ Public Class TestesTelas
 
         Clicar(f, "bt_limpar_Click")
         Responder(DialogResult.OK)
-        Clicar(f, "Button2_Click_1")
+        Clicar(f, "Button2_Click")
         Assert.Contains("Não foi informado nenhum cliente", Mensagens.Last())
     End Sub
 
