@@ -48,14 +48,14 @@ Partial Public Class frm_abertura
     End Sub
     Private Sub Imprimir_Vias()
 
-        mod_variavel.vContadorVias = 1
+        vContadorVias = 1
 
         ' Prints vQtdeViasKoomer copies, each with a fresh PrintDocument. A count of zero or less
         ' prints nothing. The counter is a shared module variable, so it is reset first.
-        Do Until mod_variavel.vContadorVias > mod_variavel.vQtdeViasKoomer
+        Do Until vContadorVias > vQtdeViasKoomer
             ImpPedido = New System.Drawing.Printing.PrintDocument
             ImpPedido.Print()
-            mod_variavel.vContadorVias = mod_variavel.vContadorVias + 1
+            vContadorVias = vContadorVias + 1
         Loop
 
     End Sub
@@ -63,35 +63,35 @@ Partial Public Class frm_abertura
         ' The current state is taken from the button text, so these captions must match exactly.
         If bt_status_restaurante.Text = "RESTAURANTE FECHADO" Then
             lbl_quantidade_pedidos.Text = "-1"
-            mod_variavel.TB = New ADODB.Recordset
-            mod_variavel.TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            mod_variavel.TB.Open("Select * from produto where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", mod_abrir_mysql.ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB = New ADODB.Recordset
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from produto where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' The restaurant can be opened only when it has at least one product. Otherwise the
             ' status stays unchanged.
-            If mod_variavel.TB.RecordCount > 0 Then
-                mod_variavel.sql = "update restaurante set status_restaurante = '1' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
-                mod_abrir_mysql.ConexaoK.Execute(mod_variavel.sql)
-                mod_variavel.vLog = "Restaurante ABERTO pelo estabelecimento às " & Now
+            If TB.RecordCount > 0 Then
+                sql = "update restaurante set status_restaurante = '1' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
+                ConexaoK.Execute(sql)
+                vLog = "Restaurante ABERTO pelo estabelecimento às " & Now
                 ' The data column gets only the date. The time appears only inside the history
                 ' text.
-                mod_abrir_mysql.ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
-                mod_variavel.vLog = ""
+                ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
+                vLog = ""
                 bt_status_restaurante.Text = "RESTAURANTE ABERTO"
                 bt_status_restaurante.BackColor = Color.Green
                 bt_status_restaurante.ForeColor = Color.White
                 Call Carregar_Pedidos_Novos()
             Else
 
-                My.Forms.frm_mensagem.lbl_mensagem.Text = "Não existem produtos cadastrados para a abertura do restaurante."
-                My.Forms.frm_mensagem.ShowDialog()
+                frm_mensagem.lbl_mensagem.Text = "Não existem produtos cadastrados para a abertura do restaurante."
+                frm_mensagem.ShowDialog()
             End If
         Else
             If bt_status_restaurante.Text = "RESTAURANTE ABERTO" Then
-                mod_variavel.sql = "update restaurante set status_restaurante = '0' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
-                mod_abrir_mysql.ConexaoK.Execute(mod_variavel.sql)
-                mod_variavel.vLog = "Restaurante FECHADO pelo estabelecimento às " & Now
-                mod_abrir_mysql.ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(mod_variavel.vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
-                mod_variavel.vLog = ""
+                sql = "update restaurante set status_restaurante = '0' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
+                ConexaoK.Execute(sql)
+                vLog = "Restaurante FECHADO pelo estabelecimento às " & Now
+                ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
+                vLog = ""
                 bt_status_restaurante.Text = "RESTAURANTE FECHADO"
                 bt_status_restaurante.BackColor = Color.Red
                 bt_status_restaurante.ForeColor = Color.White
@@ -103,12 +103,12 @@ Partial Public Class frm_abertura
         ' After either branch the status is read back from the database, and the button follows
         ' the stored value. After a manual opening, Carregar_Pedidos_Novos runs here a second
         ' time. If no restaurante row exists, the button keeps what was set above.
-        mod_variavel.TB = New ADODB.Recordset
-        mod_variavel.TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        mod_variavel.TB.Open("Select * from restaurante where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", mod_abrir_mysql.ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If mod_variavel.TB.RecordCount > 0 Then
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from restaurante where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TB.RecordCount > 0 Then
             ' Any stored value other than "0" is shown as open.
-            If mod_variavel.TB.Fields.Item("status_restaurante").Value = "0" Then
+            If TB.Fields("status_restaurante").Value = "0" Then
                 bt_status_restaurante.Text = "RESTAURANTE FECHADO"
                 bt_status_restaurante.BackColor = Color.Red
                 bt_status_restaurante.ForeColor = Color.White
@@ -123,14 +123,14 @@ Partial Public Class frm_abertura
 
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        My.Forms.frm_quem_pausar.Show()
+        frm_quem_pausar.Show()
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If lbl_telefone.Text <> "" Then
-            My.Forms.cad_observacao_clientes.lbl_telefone_cliente.Text = lbl_telefone.Text
-            My.Forms.cad_observacao_clientes.lbl_nome_cliente.Text = lbl_cliente.Text
-            My.Forms.cad_observacao_clientes.lbl_cod_empresa.Text = lbl_cod_empresa.Text
-            My.Forms.cad_observacao_clientes.Show()
+            cad_observacao_clientes.lbl_telefone_cliente.Text = lbl_telefone.Text
+            cad_observacao_clientes.lbl_nome_cliente.Text = lbl_cliente.Text
+            cad_observacao_clientes.lbl_cod_empresa.Text = lbl_cod_empresa.Text
+            cad_observacao_clientes.Show()
         Else
             MsgBox("Não foi informado nenhum cliente a ser consultado ou ser inserido alguma observação.", vbInformation, "Informação.")
         End If
@@ -152,11 +152,11 @@ Partial Public Class frm_abertura
                     ' Unlike the manual opening, this path neither checks for products nor loads
                     ' orders.
                     bt_status_restaurante.Text = "RESTAURANTE ABERTO"
-                    mod_variavel.sql = "update restaurante set status_restaurante = '1' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
-                    mod_abrir_mysql.ConexaoK.Execute(mod_variavel.sql)
-                    mod_variavel.vLog = "Restaurante ABERTO automaticamente às " & Now
-                    mod_abrir_mysql.ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(mod_variavel.vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
-                    mod_variavel.vLog = ""
+                    sql = "update restaurante set status_restaurante = '1' where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'"
+                    ConexaoK.Execute(sql)
+                    vLog = "Restaurante ABERTO automaticamente às " & Now
+                    ConexaoK.Execute("insert into log_comercio(id_restaurante,data,historico,nome_restaurante) values ('" & TextoSql(lbl_cod_empresa.Text) & "','" & Format(Now, "yyyy/MM/dd") & "', '" & TextoSql(vLog) & "','" & TextoSql(lbl_nome_empresa.Text) & "')")
+                    vLog = ""
                     bt_status_restaurante.BackColor = Color.Green
                     bt_status_restaurante.ForeColor = Color.White
                 End If
@@ -165,14 +165,14 @@ Partial Public Class frm_abertura
     End Sub
 
     Private Sub bt_gerenciador_Click(sender As Object, e As EventArgs) Handles bt_gerenciador.Click
-        mod_variavel.vCod_Empresa = lbl_cod_empresa.Text
-        My.Forms.frm_senha.Show()
+        vCod_Empresa = lbl_cod_empresa.Text
+        frm_senha.Show()
 
-        mod_variavel.TB = New ADODB.Recordset
-        mod_variavel.TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        mod_variavel.TB.Open("Select * from tp_cartao where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", mod_abrir_mysql.ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from tp_cartao where id_restaurante = '" & TextoSql(lbl_cod_empresa.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' This warning appears every time until at least one card type is recorded.
-        If mod_variavel.TB.RecordCount = 0 Then
+        If TB.RecordCount = 0 Then
             MsgBox("Prezado cliente. Até o momento, não foi informado, quais os tipos de cartões que seu estabelecimento recebe. Por favor, informar com urgência.", vbCritical, "Aviso")
         End If
     End Sub
@@ -187,23 +187,23 @@ Partial Public Class frm_abertura
         If lbl_pedido.Text <> "" And lbl_taxa_entrega.Text > 0 Then
             Call Chamar_Motoboy()
         Else
-            My.Forms.frm_pesq_ferramentas_motoboy.ShowDialog()
+            frm_pesq_ferramentas_motoboy.ShowDialog()
         End If
 
     End Sub
     Private Sub Chamar_Motoboy()
 
-        mod_variavel.vValorTxMotoboy = 0
-        mod_variavel.vEnderecoLog = ""
-        mod_variavel.vValorTxMotoboyBruta = 0
+        vValorTxMotoboy = 0
+        vEnderecoLog = ""
+        vValorTxMotoboyBruta = 0
 
-        mod_variavel.vValorTxMotoboyBruta = lbl_taxa_entrega.Text
+        vValorTxMotoboyBruta = lbl_taxa_entrega.Text
         ' The courier is offered 85% of the delivery fee, e.g. 10.00 gives 8.50. The full fee is
         ' kept in vValorTxMotoboyBruta.
         vValorTxMotoboy = lbl_taxa_entrega.Text * 0.85
         vEnderecoLog = lbl_endereco.Text & "/" & lbl_bairro.Text
-        My.Forms.frm_cad_chamar_motoboy.lbl_Valor_Taxa_Motoboy.Text = Format(vValorTxMotoboy, "#0.00")
-        My.Forms.frm_cad_chamar_motoboy.ShowDialog()
+        frm_cad_chamar_motoboy.lbl_Valor_Taxa_Motoboy.Text = Format(vValorTxMotoboy, "#0.00")
+        frm_cad_chamar_motoboy.ShowDialog()
 
     End Sub
     Private Sub bt_limpar_Click(sender As Object, e As EventArgs) Handles bt_limpar.Click

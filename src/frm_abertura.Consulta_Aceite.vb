@@ -288,7 +288,7 @@ Partial Public Class frm_abertura
             Next
             On Error Resume Next
             If Me.lbl_casback_utilizado.Text > 0 Then
-                My.Forms.frm_mensagem_3.Show()
+                frm_mensagem_3.Show()
             End If
             If Me.lbl_origem_pedido.Text = "koomer" Then
                 vStatusPedido = "Obrigado. Seu pedido acabou de ser ACEITO por " & Me.lbl_nome_empresa.Text & ". Logo, logo você estará recebendo."

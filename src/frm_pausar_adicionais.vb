@@ -48,9 +48,9 @@ Public Class frm_pausar_adicionais
             On Error Resume Next
             ' 'N' rows show green; any other value, including an empty cell, shows red.
             If dbg_pesquisa.Rows(i).Cells(3).Value = "N" Then
-                dbg_pesquisa.Rows(i).DefaultCellStyle.ForeColor() = Color.Green
+                dbg_pesquisa.Rows(i).DefaultCellStyle.ForeColor = Color.Green
             Else
-                dbg_pesquisa.Rows(i).DefaultCellStyle.ForeColor() = Color.Red
+                dbg_pesquisa.Rows(i).DefaultCellStyle.ForeColor = Color.Red
             End If
 
         Next
