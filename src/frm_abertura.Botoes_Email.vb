@@ -248,24 +248,24 @@ Partial Public Class frm_abertura
             ' empty, and the body then holds only the order details.
             If wStatusPedCliente = "Confirmado" Then
                 wMsgTitulo = lbl_nome_empresa.Text & "CONFIRMOU SEU PEDIDO."
-                wMsgTexto = "Você esta recebendo este e-mail de confirmação do seu pedido feito a " & lbl_nome_empresa.Text & Chr(13)
+                wMsgTexto = "Você esta recebendo este e-mail de confirmação do seu pedido feito a " & lbl_nome_empresa.Text & vbCr
             ElseIf wStatusPedCliente = "Recusado" Then
                 wMsgTitulo = lbl_nome_empresa.Text & " RECUSOU SEU PEDIDO."
-                wMsgTexto = "Você esta recebendo este e-mail de confirmação do seu pedido feito porque seu pedido foi recusado pelo " & lbl_nome_empresa.Text & Chr(13)
+                wMsgTexto = "Você esta recebendo este e-mail de confirmação do seu pedido feito porque seu pedido foi recusado pelo " & lbl_nome_empresa.Text & vbCr
             ElseIf wStatusPedCliente = "Entrega" Then
                 wMsgTitulo = lbl_nome_empresa.Text & " SEU PEDIDO SAIU PARA ENTREGA."
-                wMsgTexto = "Você esta recebendo este e-mail para informar que seu pedido saiu para entrega do " & lbl_nome_empresa.Text & Chr(13)
+                wMsgTexto = "Você esta recebendo este e-mail para informar que seu pedido saiu para entrega do " & lbl_nome_empresa.Text & vbCr
             ElseIf wStatusPedCliente = "Finalizado" Then
                 wMsgTitulo = lbl_nome_empresa.Text & " PEDIDO FINALIZADO."
-                wMsgTexto = "Obrigado por comprar conosco. " & lbl_nome_empresa.Text & Chr(13)
+                wMsgTexto = "Obrigado por comprar conosco. " & lbl_nome_empresa.Text & vbCr
             End If
 
-            wMsgTexto = wMsgTexto & Chr(13) _
-                                 & "Código do pedido  : " & lbl_pedido.Text & Chr(13) _
-                                 & "Subtotal.....................R$" & lbl_subtotal.Text.PadLeft(10, Chr(32)) & Chr(13) _
-                                 & "Taxa de entrega......R$" & lbl_taxa_entrega.Text.PadLeft(10, Chr(32)) & Chr(13) _
-                                 & "Total........................... R$" & lbl_total.Text.PadLeft(10, Chr(32)) & Chr(13) _
-                                 & "Produtos" & Chr(13)
+            wMsgTexto = wMsgTexto & vbCr _
+                                 & "Código do pedido  : " & lbl_pedido.Text & vbCr _
+                                 & "Subtotal.....................R$" & lbl_subtotal.Text.PadLeft(10, Chr(32)) & vbCr _
+                                 & "Taxa de entrega......R$" & lbl_taxa_entrega.Text.PadLeft(10, Chr(32)) & vbCr _
+                                 & "Total........................... R$" & lbl_total.Text.PadLeft(10, Chr(32)) & vbCr _
+                                 & "Produtos" & vbCr
 
             For i = 0 To dbg_produto.RowCount - 1
                 ' Once enabled, this stays in force for the rest of the procedure. Errors from
@@ -277,7 +277,7 @@ Partial Public Class frm_abertura
                     Dim p1 As String = dbg_produto.Rows(i).Cells(0).Value.ToString.PadLeft(6, Chr(32))
                     Dim p2 As String = dbg_produto.Rows(i).Cells(1).Value.ToString
                     Dim p3 As String = dbg_produto.Rows(i).Cells(2).Value.ToString.PadLeft(2, Chr(32))
-                    vListaProduto = vListaProduto & p1 & " - " & p2 & " - " & "R$" & p3 & Chr(13)
+                    vListaProduto = vListaProduto & p1 & " - " & p2 & " - " & "R$" & p3 & vbCr
                 End If
             Next
             wMsgTexto = wMsgTexto & vListaProduto

@@ -370,9 +370,9 @@ Partial Public Class frm_abertura
                                     .Font = New Drawing.Font(newlabel.Font.FontFamily, 10, newlabel.Font.Style)
                                     .BorderStyle = BorderStyle.None
                                     .FlatStyle = FlatStyle.Flat
-                                    ' Chr(13) puts the key, name and phone on separate lines within
+                                    ' vbCr puts the key, name and phone on separate lines within
                                     ' the fixed 288x85 label.
-                                    .Text = vChaveUnica & Chr(13) & vNomeCliente & Chr(13) & vTelefoneCliente
+                                    .Text = vChaveUnica & vbCr & vNomeCliente & vbCr & vTelefoneCliente
                                     .Visible = True
                                     ' The order key doubles as the control name, which Label_Click
                                     ' reads back to select the order.

@@ -31,10 +31,10 @@ Public Class frm_cad_chamar_motoboy
         ' negative fee blocks the request and keeps the form open.
         If CDbl(lbl_Valor_Taxa_Motoboy.Text) > 0 Then
             TB = New ADODB.Recordset
-            ' A client-side cursor (3) makes RecordCount return the real row count, which the test
+            ' A client-side cursor makes RecordCount return the real row count, which the test
             ' below depends on.
-            TB.CursorLocation = 3
-            TB.Open("Select * from tbl_empresa where empresa_cnpj = '" & Texto_Sql(vCNPJ_Restaurante) & "'", ConexaoKL, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from tbl_empresa where empresa_cnpj = '" & Texto_Sql(vCNPJ_Restaurante) & "'", ConexaoKL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' No company row for this CNPJ means the restaurant is not enabled for the courier
             ' service.
             If TB.RecordCount > 0 Then
@@ -107,10 +107,10 @@ Public Class frm_cad_chamar_motoboy
                 ConexaoKL.Execute(sql)
                 Dim vcliente_id As Integer
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' The client just inserted on this connection. If no row comes back, vcliente_id
                 ' stays 0 and the service row is written with client 0.
-                TBPesq.Open("Select * from tbl_cliente where cliente_id = LAST_INSERT_ID()", ConexaoKL, 2, 3)
+                TBPesq.Open("Select * from tbl_cliente where cliente_id = LAST_INSERT_ID()", ConexaoKL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveLast()
                     vcliente_id = TBPesq.Fields("cliente_id").Value
@@ -193,9 +193,9 @@ Public Class frm_cad_chamar_motoboy
                 Dim wMSG As String = "Tem entrega esperando. Abra app e verifique."
 
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Every courier who is working and has a device gets the push.
-                TB.Open("Select * from tbl_motoboy where device_motoboy <> '' and trabalhando_motoboy = '1'", ConexaoKL, 2, 3)
+                TB.Open("Select * from tbl_motoboy where device_motoboy <> '' and trabalhando_motoboy = '1'", ConexaoKL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 Do While Not TB.EOF
                     ' The service is written: a failed push neither stops the others nor undoes
@@ -257,8 +257,8 @@ Falha:
     ''' </summary>
     Private Sub Gerar_Motoboys_On_line()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from tbl_motoboy where trabalhando_motoboy = '1'", ConexaoKL, 2, 4)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from tbl_motoboy where trabalhando_motoboy = '1'", ConexaoKL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

@@ -172,7 +172,7 @@ Public Class frm_cad_config_koomer
 
     Private Sub txt_qtde_vias_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_qtde_vias.KeyPress
         ' Digits and Backspace only.
-        If Not Char.IsDigit(e.KeyChar) And e.KeyChar <> Chr(8) Then
+        If Not Char.IsDigit(e.KeyChar) And e.KeyChar <> vbBack Then
             e.Handled = True
         End If
     End Sub

@@ -176,7 +176,7 @@ Public Class frm_cad_produto
     Private Sub txt_valor_produto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_produto.KeyPress
         ' Only digits, comma, dot, Backspace and Enter get through.
         e.KeyChar = Chr(SoNumeros(Asc(e.KeyChar)))
-        If e.KeyChar = Chr(0) Then
+        If e.KeyChar = vbNullChar Then
             e.Handled = True
         End If
     End Sub

@@ -33,8 +33,8 @@ Public Class frm_pesq_ferramentas_motoboy
         ' Clearing first keeps a reload from duplicating rows.
         dbg_pesquisa.Rows.Clear()
         TBPesq = New ADODB.Recordset
-        TBPesq.CursorLocation = 3
-        TBPesq.Open("Select motoboy_id, motoboy_nome, trabalhando_motoboy from tbl_motoboy order by motoboy_id", ConexaoKL, 2, 3)
+        TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPesq.Open("Select motoboy_id, motoboy_nome, trabalhando_motoboy from tbl_motoboy order by motoboy_id", ConexaoKL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             Do While Not TBPesq.EOF
