@@ -215,8 +215,6 @@ Partial Public Class frm_abertura
         Dim Fonte10R As New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold) '(Titulo Produto)
 
 
-        Dim margin As Single = e.MarginBounds.Left
-
         ' Reset at the start so that printing again starts at the top.
         vcontador_linha = 0 'iniciar a linha do relatório
 
@@ -225,7 +223,6 @@ Partial Public Class frm_abertura
         Dim wy As Single = vcontador_linha
         Dim sWidth As Single = 280.0F
         Dim sHeight As Single = 90.0F
-        Dim Rectangle As New RectangleF(wx, wy, sWidth, sHeight)
         Dim pen As New Pen(Color.Black)
         ' This 280x90 frame sits at the page origin, not at the margin, and boxes the header
         ' block. The header text ends around y 80.
@@ -459,8 +456,6 @@ Partial Public Class frm_abertura
             Dim x1 As Integer = 75
             e.Graphics.DrawImage(imageAsBgPic, x1, y1)
             imageAsBgPic.Dispose()
-            y1 = 240
-            x1 = 300
 
             ' This reserves 150 units of height below the image's top edge.
             vcontador_linha = vcontador_linha + 150
