@@ -5,7 +5,8 @@ Public Class frm_mensagem_3
     End Sub
 
     Private Sub frm_mensagem_3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Copies the label text unparsed; the default instance of frm_abertura is created if none exists.
+        ' Copies the label text unparsed; the default instance of frm_abertura is created if none
+        ' exists.
         lbl_cashback.Text = frm_abertura.lbl_casback_utilizado.Text
     End Sub
 End Class
